@@ -1,0 +1,25 @@
+Imports System.Drawing.Imaging.ImageAttributes
+Imports System.Drawing.Imaging
+Imports System.IO
+Imports System.Net
+
+Public Class class_webpic
+    Public Shared Function WebPic(ByVal ImageURL As String) As System.Drawing.Bitmap
+        Dim IsValid As Boolean
+
+        'Clean provided URL
+        Dim strURL As String = Trim(ImageURL)
+        If Not strURL.ToLower().StartsWith("http://") Then strURL = "http://" & strURL
+
+        'Download data into memory stream
+        Dim objWC As New WebClient
+        ' The whole response is held in memory. Download errors reach the caller unhandled.
+        Dim objStream As New MemoryStream(objWC.DownloadData(strURL))
+
+        'Read stream into a bitmap object
+        Dim objBmp As Bitmap = Bitmap.FromStream(objStream)
+        IsValid = True
+        Return CType(objBmp, Bitmap)
+
+    End Function
+End Class

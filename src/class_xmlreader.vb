@@ -1,0 +1,23 @@
+Imports System.IO
+Imports System.Xml
+Public Class class_xmlreader
+    Public Function ReadXML(ByVal pfad As String) As Bitmap
+
+        Dim Bytearray As String
+
+        Dim tempbit As Bitmap
+        Dim xmlre As New XmlTextReader(pfad)
+        ' DTD and external references are not resolved.
+        xmlre.XmlResolver = Nothing
+        ' The root element must be "Byte-Array", holding Base64 text. FromBase64String ignores the
+        ' line breaks the writer puts in.
+        xmlre.ReadStartElement("Byte-Array")
+        Bytearray = xmlre.ReadString()
+        xmlre.Close()
+        Dim data() As Byte = Convert.FromBase64String(Bytearray)
+        Dim stream As New IO.MemoryStream(data)
+        tempbit = New Bitmap(stream)
+
+        Return tempbit
+    End Function
+End Class

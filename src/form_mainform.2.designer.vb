@@ -1,0 +1,57 @@
+Partial Class form_mainform
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuLeiste1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents DateiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NeuToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ÖffnenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SpeichernAlsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DruckenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DruckvorschauToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SchließenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BeendenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BearbeitenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AnsichtToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EffekteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents bildoeffnen1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents bildinfobg1 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents ExtraToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mauskoolbl As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents autoadjustcolorsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents bildspeichern1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents OriginalWiederherstellenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RückgängigMachenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents pfadlbl As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents SpeichernToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BlurToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Help1ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImageASCIIToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZuletztGeöffnetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents zpfadmenuitem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatusleisteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SidebarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents ColorMatrixToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImportierenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AusWebsiteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SharpenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BrightenLichtToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Brighten11ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Brighten2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ColorsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NegativeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GrayscaleToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Grayscale1ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,27 @@
+Public Class form_resize
+    Dim core As New class_core
+    Dim eventhandler As New class_core.eventhandler
+
+    Public Sub New()
+        InitializeComponent()
+        AddHandler Button1.Click, AddressOf Button1_Click
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click
+        Me.Close()
+    End Sub
+    Private Sub form_size_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        ' Width over 1920, height over 1080 or resolution over 600 dpi makes a Value assignment
+        ' throw; the empty Catch then skips all later fields.
+        Try
+            Dim b1 As Bitmap = CType(form_mainform.bild.Clone, Bitmap)
+            breitelbl.Text = b1.Width.ToString
+            widthvalue1.Value = b1.Width
+            hoehelbl.Text = b1.Height.ToString
+            heightvalue1.Value = b1.Height
+            aufllbl.Text = b1.HorizontalResolution.ToString
+            resolutionvalue.Value = CDec(b1.HorizontalResolution)
+        Catch : End Try
+
+    End Sub
+End Class

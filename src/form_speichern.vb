@@ -1,0 +1,68 @@
+Public Class form_speichern
+    Dim eventhandler As New class_core.eventhandler
+    Private bildname As String = ""
+    Private vorschaubit As Bitmap
+
+    Public Sub New(ByVal text As String, ByVal vorschaubild As Bitmap)
+        MyBase.New()
+        bildname = text
+        ' The dialog shows and saves a clone, not the caller's bitmap.
+        vorschaubit = vorschaubild.Clone
+        InitializeComponent()
+    End Sub
+
+    Private Sub form_speichern_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+
+            bildnamelbl.Text = bildname
+            vorschaupic.Image = vorschaubit
+
+        Catch ex As Exception
+
+        End Try
+        ' The main form's flag is cleared even if setting the label or preview above fails.
+        form_mainform.bildoffen = False
+    End Sub
+
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        With form_mainform
+            ' If the dialog is cancelled the name stays "Picture1", which matches no extension, so
+            ' nothing is written and both forms still close.
+            bildspeichern1.FileName = "Picture1"
+            bildspeichern1.ShowDialog()
+            If bildspeichern1.FileName <> "" Then
+                ' The format follows the extension. EndsWith is case-sensitive, so ".BMP" matches
+                ' no branch.
+                If bildspeichern1.FileName.EndsWith(".bmp") Then
+                    vorschaubit.Save(bildspeichern1.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
+                ElseIf bildspeichern1.FileName.EndsWith(".jpg") Or bildspeichern1.FileName.EndsWith(".jpeg") Then
+                    vorschaubit.Save(bildspeichern1.FileName, System.Drawing.Imaging.ImageFormat.Jpeg)
+                ElseIf bildspeichern1.FileName.EndsWith(".png") Then
+                    vorschaubit.Save(bildspeichern1.FileName, System.Drawing.Imaging.ImageFormat.Png)
+                ElseIf bildspeichern1.FileName.EndsWith(".gif") Then
+                    vorschaubit.Save(bildspeichern1.FileName, System.Drawing.Imaging.ImageFormat.Gif)
+                ElseIf bildspeichern1.FileName.EndsWith(".emf") Then
+                    vorschaubit.Save(bildspeichern1.FileName, System.Drawing.Imaging.ImageFormat.Emf)
+                ElseIf bildspeichern1.FileName.EndsWith(".wmf") Then
+                    vorschaubit.Save(bildspeichern1.FileName, System.Drawing.Imaging.ImageFormat.Wmf)
+                ElseIf bildspeichern1.FileName.EndsWith(".tif") Or bildspeichern1.FileName.EndsWith(".tiff") Then
+                    vorschaubit.Save(bildspeichern1.FileName, System.Drawing.Imaging.ImageFormat.Tiff)
+                ElseIf bildspeichern1.FileName.EndsWith(".exif") Then
+                    vorschaubit.Save(bildspeichern1.FileName, System.Drawing.Imaging.ImageFormat.Exif)
+                ElseIf bildspeichern1.FileName.EndsWith(".ico") Then
+                    vorschaubit.Save(bildspeichern1.FileName, System.Drawing.Imaging.ImageFormat.Icon)
+                End If
+            End If
+        End With
+        ' Yes and No both end by closing this dialog and then the main form.
+        Me.Close()
+        form_mainform.Close()
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Me.Close()
+        form_mainform.Close()
+    End Sub
+
+End Class
