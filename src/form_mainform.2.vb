@@ -244,20 +244,20 @@ Partial Public Class form_mainform
         End If
     End Sub
 
-    Private Sub form_mainform_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub form_mainform_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Try
             lineal_redraw()
         Catch
         End Try
     End Sub
-    Private Sub form_mainform_Shown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub form_mainform_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         Try
             lineal_redraw()
         Catch
 
         End Try
     End Sub
-    Private Sub hauptfenster_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub hauptfenster_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' The close is cancelled before anything else, so an unsaved image always keeps the window
         ' open. The save form opens without blocking, and the user has to close the window again.
         If (speicherpfad = "" And bildoffen = True) Then
@@ -292,7 +292,7 @@ Partial Public Class form_mainform
 
         End Try
     End Sub
-    Private Sub hauptfenster_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub hauptfenster_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             MenuLeiste1.Renderer = renderer
         Catch
@@ -411,6 +411,54 @@ Partial Public Class form_mainform
         End If
         Return image1
     End Function
+
+    ''' <summary>
+    ''' Opens the file at pfad: a program file offers its icons (form_iconselect), a GIF of more than
+    ''' one frame offers its frames (form_gifhandler), any other picture is shown at once.
+    ''' </summary>
+    Public Sub openimage(ByVal pfad As String, ByVal neu As Boolean)
+        If pfad.EndsWith(".exe") Or pfad.EndsWith(".dll") Or pfad.EndsWith(".ocx") Then
+            Try
+                Dim entpacker As New class_IconEntpacker
+                Dim iconwahl As New form_iconselect(entpacker.Extract(pfad, IconSize.Small), entpacker.Extract(pfad, IconSize.Large), pfad)
+                iconwahl.Show()
+            Catch ex As Exception
+                eventhandler.ShowError("Could not open File!", ex)
+            End Try
+            Exit Sub
+        End If
+        Dim geladen As Bitmap = New class_getimage().GetImage(pfad)
+        If pfad.EndsWith(".gif") AndAlso geladen.GetFrameCount(New Imaging.FrameDimension(geladen.FrameDimensionsList(0))) > 1 Then
+            Dim gifwahl As New form_gifhandler(geladen, pfad)
+            gifwahl.Show()
+        Else
+            openimage(geladen, pfad, neu)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Shows a copy of image as the picture to work on. neu marks a newly opened picture: it becomes the
+    ''' recently opened file, a layer and a log entry; a restore only reloads.
+    ''' </summary>
+    Public Sub openimage(ByVal image As Bitmap, ByVal pfad As String, ByVal neu As Boolean)
+        bildupdate(New Bitmap(image), True)
+        picpanel1.Visible = True
+        bildanzeige.Location = core.CenterImage(bild, picpanel1)
+        bildsize = bild.Size
+        loadPictureInfos(pfad)
+        ButtonsAktivieren(True)
+        bildoffen = True
+        speicherpfad = ""
+        RefreshZoom(100)
+        If neu Then
+            My.Settings.zuletztgeopend = pfad
+            My.Settings.Save()
+            zpfadmenuitem.Text = pfad
+            zpfadmenuitem.Enabled = True
+            ebenenhandler.layeradd(bild, Path.GetFileName(pfad))
+            core.AddLog("Picture opened: " & pfad)
+        End If
+    End Sub
 
     Private Sub ÖffnenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ÖffnenToolStripMenuItem.Click
         Dim dnpfaderg As DialogResult

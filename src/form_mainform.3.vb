@@ -162,14 +162,14 @@ Partial Public Class form_mainform
             eventhandler.ShowError("Cannot save picture in Clipboard!", ex)
         End Try
     End Sub
-    Private Sub FromClipboardToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FromClipboardToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FromClipboardToolStripMenuItem.Click
         ' The ContainsImage check ensures object_create is only called when the clipboard really
         ' holds an image.
         If Clipboard.ContainsImage Then
             object_create(Clipboard.GetImage, 0, 0)
         End If
     End Sub
-    Private Sub PasteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PasteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem.Click
         'Datei öffnen, um eine Ebene hinzuzufügen
         Dim pastedialog As New OpenFileDialog
         With pastedialog
@@ -184,7 +184,7 @@ Partial Public Class form_mainform
 
     '-------------------------------------- BILD --------------------------------
     '-------------------------------------- AUSSCHNEIDEN
-    Private Sub DeleteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DeleteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteToolStripMenuItem.Click
         'Restlichen Teil des Bilds löschen:
         grafik.Clear(Color.White)
         bildupdate(bild, True)
@@ -215,7 +215,7 @@ Partial Public Class form_mainform
         form_ueber.Show()
     End Sub
 
-    Private Sub ThanksToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ThanksToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ThanksToolStripMenuItem.Click
         form_thanks.Show()
     End Sub
 
@@ -517,18 +517,18 @@ Partial Public Class form_mainform
     Private Sub BildASCIIToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImageASCIIToolStripMenuItem.Click
         form_picascii.Show()
     End Sub
-    Private Sub DTransformToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DTransformToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DTransformToolStripMenuItem.Click
         form_transform.Show()
     End Sub
     Private Sub BilderÜbertragenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TransferImagesToolStripMenuItem.Click
         form_bildcopy.Show()
     End Sub
-    Private Sub CompareBitmapsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CompareBitmapsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CompareBitmapsToolStripMenuItem.Click
         form_bitmapdifference.Show()
     End Sub
 
     '**************** DRAWING --------------------------------------------------------------
-    Private Sub DrawingToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DrawingToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DrawingToolStripMenuItem.Click
         form_zeichneneinst.Show()
     End Sub
 
@@ -556,40 +556,40 @@ Partial Public Class form_mainform
     End Sub
 
     ' ZOOM ME!!! _________________________________________________________________________________________________________________
-    Private Sub zoommenubut1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub zoommenubut1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles zoommenubut1.Click
         ' Each preset replaces bild with the scaled result and passes the same percentage to
         ' RefreshZoom, so the zoom display matches the last scaling.
         bild = zoomclass.ScaleByPercent(bild, 200)
         RefreshZoom(200)
         bildupdate(bild, True)
     End Sub
-    Private Sub zoommenubut2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub zoommenubut2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles zoommenubut2.Click
         bild = zoomclass.ScaleByPercent(bild, 150)
         RefreshZoom(150)
         bildupdate(bild, True)
     End Sub
-    Private Sub zoommenubut3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub zoommenubut3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles zoommenubut3.Click
         bild = zoomclass.ScaleByPercent(bild, 125)
         RefreshZoom(125)
         bildupdate(bild, True)
     End Sub
-    Private Sub zoommenubut4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub zoommenubut4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles zoommenubut4.Click
         bild = zoomclass.ScaleByPercent(bild, 100)
         RefreshZoom(100)
         bildupdate(bild, True)
     End Sub
-    Private Sub zoommenubut5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub zoommenubut5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles zoommenubut5.Click
         bild = zoomclass.ScaleByPercent(bild, 75)
         RefreshZoom(75)
         bildupdate(bild, True)
     End Sub
-    Private Sub zoommenubut6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub zoommenubut6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles zoommenubut6.Click
         bild = zoomclass.ScaleByPercent(bild, 50)
         RefreshZoom(50)
         bildupdate(bild, True)
     End Sub
 
-    Private Sub customzoombox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub customzoombox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles customzoombox1.KeyDown
         If e.KeyCode = Keys.Enter Then
             Dim zoomanzahl As Integer = 0
             ' Convert.ToInt32 accepts whole numbers only. Values from 1 to 500 percent are
@@ -611,7 +611,7 @@ Partial Public Class form_mainform
 
     ' BILDANZEIGE _______________________________________________________________________________________________________________
 
-    Private Sub bildanzeige_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub bildanzeige_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles bildanzeige.MouseDown
         If e.Button = MouseButtons.Left Then
             'Ausschneide-Rechteck löschen:
             If bildanzeige.Controls.Count = 1 Then 'Falls das Ausschneide-Rechteck zu sehen sein sollte

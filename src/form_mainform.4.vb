@@ -1,7 +1,7 @@
 Partial Public Class form_mainform
     Inherits System.Windows.Forms.Form
 
-    Private Sub bildanzeige_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub bildanzeige_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles bildanzeige.MouseMove
 
         ' MouseButtons gives the current button state, so drawing only happens while the left
         ' button is held and zeichnakt is set.
@@ -126,7 +126,7 @@ Partial Public Class form_mainform
         mauskoolbl.Text = "X: " & e.X.ToString & " | Y:" & e.Y.ToString
 
     End Sub
-    Private Sub bildanzeige_MouseLeave(sender As Object, e As System.EventArgs)
+    Private Sub bildanzeige_MouseLeave(sender As Object, e As System.EventArgs) Handles bildanzeige.MouseLeave
         ' Resets the label and repaints to remove the magnifier frame and pipette overlay.
         mauskoolbl.Text = "X: 0 | Y: 0"
         bildanzeige.Refresh()
@@ -279,7 +279,7 @@ Partial Public Class form_mainform
         toolhandler.ToolInsertText()
     End Sub
 
-    Private Sub Slot2ToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Slot2ToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs) Handles Slot2ToolStripMenuItem1.Click
         Usc_sidebar1.bildhinzufuegen(2, bild)
     End Sub
 
@@ -287,15 +287,15 @@ Partial Public Class form_mainform
         Usc_sidebar1.bildhinzufuegen(1, bild)
     End Sub
 
-    Private Sub Slot3ToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Slot3ToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs) Handles Slot3ToolStripMenuItem1.Click
         Usc_sidebar1.bildhinzufuegen(3, bild)
     End Sub
 
-    Private Sub Slot4ToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Slot4ToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs) Handles Slot4ToolStripMenuItem1.Click
         Usc_sidebar1.bildhinzufuegen(4, bild)
     End Sub
 
-    Private Sub Slot5ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Slot5ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles Slot5ToolStripMenuItem.Click
         Usc_sidebar1.bildhinzufuegen(5, bild)
     End Sub
 
@@ -325,75 +325,75 @@ Partial Public Class form_mainform
         End Try
     End Sub
 
-    Private Sub updatebut1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub updatebut1_Click(sender As System.Object, e As System.EventArgs) Handles updatebut1.Click
         bildupdate(bild, True)
     End Sub
 
-    Private Sub cursorbut1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cursorbut1_Click(sender As System.Object, e As System.EventArgs) Handles cursorbut1.Click
         toolhandler.ToolMaus()
     End Sub
 
-    Private Sub markbut1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub markbut1_Click(sender As System.Object, e As System.EventArgs) Handles markbut1.Click
         toolhandler.ToolMarkieren()
     End Sub
 
-    Private Sub cutbut1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cutbut1_Click(sender As System.Object, e As System.EventArgs) Handles cutbut1.Click
         toolhandler.ToolAusschneiden()
     End Sub
 
-    Private Sub linealbut1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub linealbut1_Click(sender As System.Object, e As System.EventArgs) Handles linealbut1.Click
         toolhandler.ToolMessen()
     End Sub
 
-    Private Sub penbut1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub penbut1_Click(sender As System.Object, e As System.EventArgs) Handles penbut1.Click
         toolhandler.ToolStift()
     End Sub
 
-    Private Sub brushbut1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub brushbut1_Click(sender As System.Object, e As System.EventArgs) Handles brushbut1.Click
         toolhandler.ToolPinsel()
     End Sub
 
-    Private Sub pimpettebut1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub pimpettebut1_Click(sender As System.Object, e As System.EventArgs) Handles pimpettebut1.Click
         toolhandler.ToolPimpette()
     End Sub
 
-    Private Sub fillbut1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub fillbut1_Click(sender As System.Object, e As System.EventArgs) Handles fillbut1.Click
         toolhandler.ToolFuellen()
     End Sub
 
-    Private Sub linebut1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub linebut1_Click(sender As System.Object, e As System.EventArgs) Handles linebut1.Click
         toolhandler.ToolLine()
     End Sub
 
-    Private Sub rectbut1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub rectbut1_Click(sender As System.Object, e As System.EventArgs) Handles rectbut1.Click
         toolhandler.ToolRectangleNormal()
     End Sub
 
-    Private Sub rectbut2_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub rectbut2_Click(sender As System.Object, e As System.EventArgs) Handles rectbut2.Click
         toolhandler.ToolRectangleGradient()
     End Sub
 
-    Private Sub circlebut1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub circlebut1_Click(sender As System.Object, e As System.EventArgs) Handles circlebut1.Click
         toolhandler.ToolCircleNormal()
     End Sub
 
-    Private Sub circlebut2_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub circlebut2_Click(sender As System.Object, e As System.EventArgs) Handles circlebut2.Click
         toolhandler.ToolCircleGradient()
     End Sub
 
-    Private Sub lupebut1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub lupebut1_Click(sender As System.Object, e As System.EventArgs) Handles lupebut1.Click
         toolhandler.ToolLupe()
     End Sub
 
-    Private Sub textbut1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub textbut1_Click(sender As System.Object, e As System.EventArgs) Handles textbut1.Click
         toolhandler.ToolInsertText()
     End Sub
 
-    Private Sub BrightenToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BrightenToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles BrightenToolStripMenuItem.Click
         toolhandler.ToolBrighten()
     End Sub
 
-    Private Sub DarkenToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub DarkenToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles DarkenToolStripMenuItem.Click
         toolhandler.ToolDarken()
     End Sub
 End Class

@@ -9,15 +9,15 @@ Partial Public Class form_mainform
 
     ''' <summary>
     ''' Fields declared with Dim at class level are Private in Visual Basic, so only code inside
-    ''' form_mainform reaches these handlers. Each one is Nothing until it is assigned.
+    ''' form_mainform reaches these handlers. Each one is created with the form.
     ''' </summary>
-    Dim core As class_core
-    Dim eventhandler As class_core.eventhandler
-    Dim effekthandler As class_core.effecthandler
-    Dim ebenenhandler As class_core.ebenenhandler
-    Dim languagehandler As class_core.sprachhandler
-    Dim cursorhandler As class_core.cursorhandler
-    Dim toolhandler As class_core.toolhandler
+    Dim core As New class_core
+    Dim eventhandler As New class_core.eventhandler
+    Dim effekthandler As New class_core.effecthandler
+    Dim ebenenhandler As New class_core.ebenenhandler
+    Dim languagehandler As New class_core.sprachhandler
+    Dim cursorhandler As New class_core.cursorhandler
+    Dim toolhandler As New class_core.toolhandler
 
     ''' <summary>
     ''' Bitmap and Graphics both hold GDI+ resources and implement IDisposable. If another object is
@@ -48,7 +48,7 @@ Partial Public Class form_mainform
     ''' <summary>
     ''' renderer is not declared WithEvents, so no Handles clause can bind to its events.
     ''' </summary>
-    Dim renderer As MenuRenderer.RibbonMenuRenderer
+    Dim renderer As New MenuRenderer.RibbonMenuRenderer
     ''' <summary>
     ''' String fields start as Nothing, not as an empty string, until they are assigned.
     ''' </summary>
@@ -148,7 +148,7 @@ Partial Public Class form_mainform
     Public brightenfactor As Integer
     Public brightensize As Integer
     Public logtext As String
-    Private zoomclass As class_imagezoom
+    Private zoomclass As New class_imagezoom
     Friend WithEvents Slot2ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Slot3ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Slot4ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem

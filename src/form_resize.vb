@@ -24,4 +24,7 @@ Public Class form_resize
         Catch : End Try
 
     End Sub
+
+    Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs)
+    End Sub
 End Class

@@ -1,0 +1,3 @@
+Public Class form_gifanimator
+    Inherits System.Windows.Forms.Form
+End Class

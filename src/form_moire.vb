@@ -1,0 +1,3 @@
+Public Class form_moire
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class form_texteinf
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class form_thanks
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class form_ueber
+    Inherits System.Windows.Forms.Form
+End Class
