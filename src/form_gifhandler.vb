@@ -27,7 +27,7 @@ Public Class form_gifhandler
     Private Sub form_gifhandler_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         Try
             fdim = New FrameDimension(grafik.FrameDimensionsList(0))
-            nAnzBilder = grafik.GetFrameCount(fdim) - 1
+            nAnzBilder = grafik.GetFrameCount(fdim)
 
             For i As Integer = 0 To nAnzBilder - 1
                 framecombo1.Items.Add(Convert.ToString(i + 1))

@@ -486,9 +486,7 @@ Partial Public Class form_mainform
         Dim url As String = ""
         url = InputBox("Please insert the URL of the Picture.", "Import Image from Website...", "http://")
         Try
-            ' Only bild is replaced. The picture box, preview, histogram and menu states are not
-            ' updated here.
-            bild = class_webpic.WebPic(url)
+            openimage(class_webpic.WebPic(url), url, False)
         Catch ex As Exception
             eventhandler.ShowError("No connection to the internet or wrong path!", ex)
         End Try

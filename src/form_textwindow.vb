@@ -1,5 +1,7 @@
 Public Class form_textwindow
-    Inherits System.Windows.Forms.Form
     Public Sub New(ByVal text As String, ByVal title As String)
+        InitializeComponent()
+        textbox1.Text = text
+        Me.Text = title
     End Sub
 End Class
