@@ -624,9 +624,8 @@ Partial Public Class form_mainform
             End If
             'Zeichnen-Modus
             If e.Button = Windows.Forms.MouseButtons.Left Then 'Wenn linke Maus-Taste gedrückt
-                ' zeichnakt is set on the first left press and not cleared in this handler. While
-                ' it stays True, further presses start no pen, selection, fill, text or brighten
-                ' action. The pipette below still runs.
+                ' zeichnakt is set on the left press and cleared by MouseUp at the end of the
+                ' stroke. While it is True, no other press starts a tool. The pipette below still runs.
                 If Not zeichnakt Then
                     zeichnakt = True
                     startpunkt = e.Location

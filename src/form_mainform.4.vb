@@ -132,6 +132,57 @@ Partial Public Class form_mainform
         bildanzeige.Refresh()
     End Sub
 
+    Private Sub bildanzeige_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles bildanzeige.MouseUp
+        ' Ends the stroke MouseDown started, so the next press starts a new one.
+        If Not zeichnakt Then Exit Sub
+        zeichnakt = False
+        If mark = True Or ausschn = True Then
+            ' A drag to the left or upwards has a negative width or height. The part is taken from
+            ' the smaller corner, and only as far as it lies inside the picture.
+            Dim teil As Rectangle = Rectangle.Intersect(New Rectangle(Math.Min(ausschnX, ausschnX + ausschnWidth), Math.Min(ausschnY, ausschnY + ausschnHeight), Math.Abs(ausschnWidth), Math.Abs(ausschnHeight)), New Rectangle(Point.Empty, bild.Size))
+            ausschnWidth = 0
+            ausschnHeight = 0
+            If teil.Width > 0 And teil.Height > 0 Then
+                markbit = bild.Clone(teil, bild.PixelFormat)
+                If ausschn = True Then grafik.FillRectangle(Brushes.White, teil)
+                ' The part is shown as the movable overlay; the next press draws it back.
+                object_create(markbit, teil.X, teil.Y)
+            End If
+        End If
+        bildupdate(bild, True)
+    End Sub
+
+    Private Sub _handler_CaptureFinished(ByVal sender As Object, ByVal e As CaptureEventArgs) Handles _handler.CaptureFinished
+        ' The measuring tool only shows its line; the line tool draws it into the picture.
+        If linieakt = True Then
+            grafik.DrawLine(New Pen(Usc_sidebar1.colorpic1.BackColor, Usc_sidebar1.we_gr1.Value), e.Startpunkt, e.Endpunkt)
+            bildupdate(bild, True)
+        End If
+    End Sub
+
+    Private Sub _handlerRect_CaptureFinished(ByVal sender As Object, ByVal e As CaptureEventArgs) Handles _handlerRect.CaptureFinished
+        rechteckpos = New Point(Math.Min(e.Startpunkt.X, e.Endpunkt.X), Math.Min(e.Startpunkt.Y, e.Endpunkt.Y))
+        rechteckgr = New Size(Math.Abs(e.Endpunkt.X - e.Startpunkt.X), Math.Abs(e.Endpunkt.Y - e.Startpunkt.Y))
+        rechteck = New Rectangle(rechteckpos, rechteckgr)
+        kreis = rechteck
+        pr = New Pen(Usc_sidebar1.colorpic1.BackColor, Usc_sidebar1.we_gr1.Value)
+        If rechteckgradient = True Or kreisgradient = True Then
+            ' A gradient needs an area; a click without a drag draws nothing.
+            If rechteckgr.Width = 0 Or rechteckgr.Height = 0 Then Exit Sub
+            Dim verlauf As New Drawing2D.LinearGradientBrush(rechteck, pr.Color, Color.White, Drawing2D.LinearGradientMode.Horizontal)
+            If rechteckgradient = True Then
+                grafik.FillRectangle(verlauf, rechteck)
+            Else
+                grafik.FillEllipse(verlauf, kreis)
+            End If
+        ElseIf rechteckakt = True Then
+            grafik.DrawRectangle(pr, rechteck)
+        ElseIf kreisakt = True Then
+            grafik.DrawEllipse(pr, kreis)
+        End If
+        bildupdate(bild, True)
+    End Sub
+
     'Pinsel aufhellen
     Public Function BrightenArea(e As MouseEventArgs, ByVal bit As Bitmap, areasize As Integer, factor As Integer) As Bitmap
         ' areasize / 2 is a Double rounded back to Integer, and both loops include their end
