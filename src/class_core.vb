@@ -1155,7 +1155,8 @@ Public Class class_core
 
         Public Sub deletealllayers()
             For Replace As Integer = 0 To form_mainform.ebenenanzahl
-                layerdelete(Replace)
+                'immer die erste: die Liste rückt beim Löschen nach
+                layerdelete(0)
             Next
         End Sub
 
