@@ -48,8 +48,7 @@ Partial Class usc_ebene
         '
         'usc_ebene
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.Controls.Add(Me.ebenenlbl)
         Me.Controls.Add(Me.ebenenpic)
         Me.Cursor = System.Windows.Forms.Cursors.Hand

@@ -377,8 +377,7 @@ Partial Class usc_sidebar
         '
         'usc_sidebar
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.Controls.Add(Me.slot5)
         Me.Controls.Add(Me.slot4)
         Me.Controls.Add(Me.slot3)
