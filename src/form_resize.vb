@@ -26,5 +26,15 @@ Public Class form_resize
     End Sub
 
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Try
+            ' ComboBox1 offers only Pixel, so width and height are pixel counts.
+            Dim b1 As New Bitmap(form_mainform.bild, CInt(widthvalue1.Value), CInt(heightvalue1.Value))
+            b1.SetResolution(resolutionvalue.Value, resolutionvalue.Value)
+            form_mainform.bildupdate(b1, True)
+            core.AddLog("Image: Resize")
+            Me.Close()
+        Catch ex As Exception
+            eventhandler.ShowError(core.errortext, ex)
+        End Try
     End Sub
 End Class
