@@ -7,9 +7,9 @@ Public Class form_selectlang
         ' dialog open.
         If ComboBox1.Text = "Deutsch" Or ComboBox1.Text = "English" Then
             If ComboBox1.Text = "English" Then
-                sprachhandler.SetLanguage("englisch")
+                sprachhandler.SetLanguage(class_core.langugage.english)
             ElseIf ComboBox1.Text = "Deutsch" Then
-                sprachhandler.SetLanguage("deutsch")
+                sprachhandler.SetLanguage(class_core.langugage.german)
             End If
             Me.Close()
         Else
