@@ -1,0 +1,278 @@
+Imports System.Net
+Imports System.Reflection
+
+Public Class LanguageTests
+    ' Every test leaves the program in English, the designer's texts.
+    Private Sub PruefeSprache(ByVal datei As String, ByVal oeffnen As String, ByVal maus As String, ByVal stift As String)
+        Assert.Equal(datei, Main.DateiToolStripMenuItem.Text)
+        Assert.Equal(oeffnen, Main.ÖffnenToolStripMenuItem.Text)
+        Assert.Equal(maus, Main.MausToolStripMenuItem.Text)
+        Assert.Equal(stift, Main.penbut1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub LanguageMenu_SwitchesTheTextsAndKeepsTheChoice()
+        UI.Run(Sub()
+                   Main.DeutschToolStripMenuItem.PerformClick()
+                   PruefeSprache("Datei", "Öffnen", "Maus", "Stift")
+                   Assert.Equal(1, My.Settings.language)
+                   Main.EnglishToolStripMenuItem.PerformClick()
+                   PruefeSprache("File", "Open", "Cursor", "Pencil")
+                   Assert.Equal(0, My.Settings.language)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SelectLang_SetsTheChosenLanguageAndCloses()
+        UI.Run(Sub()
+                   Dim wahl As New form_selectlang
+                   wahl.Show()
+                   wahl.ComboBox1.Text = "Deutsch"
+                   wahl.Button1.PerformClick()
+                   PruefeSprache("Datei", "Öffnen", "Maus", "Stift")
+                   Assert.True(wahl.IsDisposed)
+                   wahl = New form_selectlang
+                   wahl.Show()
+                   wahl.ComboBox1.Text = "English"
+                   wahl.Button1.PerformClick()
+                   PruefeSprache("File", "Open", "Cursor", "Pencil")
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SelectLang_OtherTextKeepsTheDialogOpenWithAMessage()
+        Dim vorher As Integer = UI.Offen(Of form_infodialog)().Count
+        UI.Run(Sub()
+                   Dim wahl As New form_selectlang
+                   wahl.Show()
+                   wahl.ComboBox1.Text = "Klingonisch"
+                   wahl.Button1.PerformClick()
+                   Assert.True(wahl.Visible)
+                   wahl.Close()
+               End Sub)
+        Dim meldungen As List(Of form_infodialog) = UI.Offen(Of form_infodialog)()
+        Assert.Equal(vorher + 1, meldungen.Count)
+        UI.Run(Sub() meldungen.ForEach(Sub(f) f.Close()))
+    End Sub
+
+    <Fact>
+    Public Sub Start_ReadsTheLanguageSetting()
+        UI.Run(Sub()
+                   My.Settings.language = 1
+                   UI.Ausloesen(Main, "Load", EventArgs.Empty)
+                   PruefeSprache("Datei", "Öffnen", "Maus", "Stift")
+                   My.Settings.language = 0
+                   UI.Ausloesen(Main, "Load", EventArgs.Empty)
+                   PruefeSprache("File", "Open", "Cursor", "Pencil")
+               End Sub)
+    End Sub
+End Class
+
+Public Class ExtraDialogTests
+    <Fact>
+    Public Sub AntiAliasing_ChoiceReachesGrafikAtOnceAndStays()
+        UI.Oeffnen(20, 20, Color.White)
+        UI.Run(Sub()
+                   Main.DrawingToolStripMenuItem.PerformClick()
+                   Dim einst As form_zeichneneinst = Forms.form_zeichneneinst
+                   Assert.Equal("AntiAlias", einst.ComboBox1.Text)
+                   einst.ComboBox1.SelectedItem = "None"
+                   einst.okbut.PerformClick()
+                   Assert.Equal(Drawing2D.SmoothingMode.None, Main.grafik.SmoothingMode)
+                   Assert.True(einst.IsDisposed)
+                   Main.bildupdate(Main.bild, True)
+                   Assert.Equal(Drawing2D.SmoothingMode.None, Main.grafik.SmoothingMode)
+                   Main.grafikmodus = Drawing2D.SmoothingMode.AntiAlias
+               End Sub)
+    End Sub
+
+    Private Sub Eingeben(ByVal konsole As form_console, ByVal befehl As String)
+        konsole.eingabebox.Text = befehl
+        UI.Ausloesen(konsole.eingabebox, "KeyDown", New KeyEventArgs(Keys.Enter))
+    End Sub
+
+    <Fact>
+    Public Sub Console_RunsTheMenuCommandOfTheTypedName()
+        UI.Run(Sub()
+                   Main.ConsoleToolStripMenuItem.PerformClick()
+                   Dim konsole As form_console = Forms.form_console
+                   Eingeben(konsole, "help")
+                   Assert.Contains(vbNewLine & "Statusbar" & vbNewLine, konsole.ausgabebox.Text)
+                   Assert.Equal("", konsole.eingabebox.Text)
+                   Eingeben(konsole, "statusbar")
+                   Assert.False(Main.StatusStrip1.Visible)
+                   Eingeben(konsole, "Statusbar")
+                   Assert.True(Main.StatusStrip1.Visible)
+                   konsole.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Console_UnknownNameRunsNothingAndSaysSo()
+        UI.Run(Sub()
+                   Main.ConsoleToolStripMenuItem.PerformClick()
+                   Dim konsole As form_console = Forms.form_console
+                   Eingeben(konsole, "Statusleiste")
+                   Assert.Contains("Unknown command: Statusleiste", konsole.ausgabebox.Text)
+                   Assert.True(Main.StatusStrip1.Visible)
+                   konsole.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub About_ShowsNameAndVersion()
+        UI.Run(Sub() Main.AboutToolStripMenuItem.PerformClick())
+        Dim ueber As form_ueber = UI.Offen(Of form_ueber)().Single()
+        UI.Run(Sub()
+                   Assert.Equal(GetType(form_mainform).Assembly.GetCustomAttribute(Of AssemblyProductAttribute)().Product, ueber.namelbl.Text)
+                   Assert.Equal("Version " & GetType(form_mainform).Assembly.GetName().Version.ToString, ueber.versionlbl.Text)
+                   ueber.okbut.PerformClick()
+               End Sub)
+        Assert.Empty(UI.Offen(Of form_ueber)())
+    End Sub
+
+    <Fact>
+    Public Sub Thanks_ShowsTheThanksText()
+        UI.Run(Sub() Main.ThanksToolStripMenuItem.PerformClick())
+        Dim danke As form_thanks = UI.Offen(Of form_thanks)().Single()
+        UI.Run(Sub()
+                   Assert.StartsWith("Thanks", danke.Label1.Text)
+                   danke.okbut.PerformClick()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HelpWindow_ShowsTheTextOfTheChosenTopic()
+        UI.Run(Sub()
+                   Main.Help1ToolStripMenuItem1.PerformClick()
+                   Dim hilfe As form_hilfefenster = Forms.form_hilfefenster
+                   Assert.StartsWith("Foto Editor opens pictures", hilfe.hilfetextbox1.Text)
+                   hilfe.TreeView1.SelectedNode = hilfe.TreeView1.Nodes(1).Nodes(0).Nodes(0)
+                   Assert.StartsWith("File > New > Image", hilfe.hilfetextbox1.Text)
+                   hilfe.TreeView1.SelectedNode = hilfe.TreeView1.Nodes(1).Nodes(0).Nodes(1)
+                   Assert.StartsWith("File > Open", hilfe.hilfetextbox1.Text)
+                   hilfe.Close()
+               End Sub)
+    End Sub
+End Class
+
+' The parts no menu reaches, run as a caller would.
+Public Class UnreachedPartTests
+    <Fact>
+    Public Sub ClassUpdate_DownloadsTheLinkIntoTheFile()
+        Dim port As Integer = New Random().Next(20000, 40000)
+        Dim daten As Byte() = {1, 2, 3, 250, 0, 42}
+        Dim ziel As String = IO.Path.GetTempFileName()
+        Using server As New HttpListener
+            server.Prefixes.Add("http://127.0.0.1:" & port & "/")
+            server.Start()
+            Dim antwort = Task.Run(Sub()
+                                       Dim anfrage As HttpListenerContext = server.GetContext()
+                                       anfrage.Response.ContentLength64 = daten.Length
+                                       anfrage.Response.OutputStream.Write(daten, 0, daten.Length)
+                                       anfrage.Response.Close()
+                                   End Sub)
+            Dim update As New class_core.class_update("http://127.0.0.1:" & port & "/neu.bin", ziel)
+            update.updatethread.Start()
+            update.updatethread.Join()
+            antwort.Wait()
+            Assert.True(update.erfolgreich)
+        End Using
+        Assert.Equal(daten, IO.File.ReadAllBytes(ziel))
+    End Sub
+
+    <Fact>
+    Public Sub ClassUpdate_UnreachableLinkIsNoSuccess()
+        Dim ziel As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        Dim update As New class_core.class_update("http://127.0.0.1:1/neu.bin", ziel)
+        update.updatethread.Start()
+        update.updatethread.Join()
+        Assert.False(update.erfolgreich)
+        Assert.False(IO.File.Exists(ziel))
+    End Sub
+
+    <Fact>
+    Public Sub GetImage_ReadsAPictureFile()
+        Dim pfad As String = UI.Bilddatei(7, 5, Color.Blue)
+        UI.Run(Sub()
+                   Dim bild As Bitmap = New class_getimage().GetImage(pfad)
+                   Assert.Equal(New Size(7, 5), bild.Size)
+                   Assert.Equal(Color.Blue.ToArgb(), bild.GetPixel(2, 2).ToArgb())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GetImage_MissingFileGivesTheSmallBlankPictureAndAnError()
+        Dim vorher As Integer = UI.Offen(Of form_errordialog)().Count
+        UI.Run(Sub()
+                   Dim bild As Bitmap = New class_getimage().GetImage("/tmp/gibtsnicht_" & Guid.NewGuid().ToString("N") & ".png")
+                   Assert.Equal(New Size(10, 10), bild.Size)
+               End Sub)
+        Dim fehler As List(Of form_errordialog) = UI.Offen(Of form_errordialog)()
+        Assert.Equal(vorher + 1, fehler.Count)
+        UI.Run(Sub() fehler.ForEach(Sub(f) f.Close()))
+    End Sub
+
+    <Fact>
+    Public Sub SelectiveGrayScale_KeepsTheChosenHueAndGreysTheRest()
+        Dim bild As New Bitmap(2, 1)
+        bild.SetPixel(0, 0, Color.Red)
+        bild.SetPixel(1, 0, Color.Blue)
+        Dim filter As IFilter = New SelectiveGrayScaleFilter With {.UnchangedColor = Color.Red, .HueTolerance = 0.1, .SaturationTolerance = 1, .LightnessTolerance = 1}
+        Dim ergebnis As Bitmap = filter.ExecuteFilter(bild)
+        Assert.Equal(Color.Red.ToArgb(), ergebnis.GetPixel(0, 0).ToArgb())
+        Assert.Equal(Color.FromArgb(28, 28, 28).ToArgb(), ergebnis.GetPixel(1, 0).ToArgb())
+        Assert.Equal(Color.Blue.ToArgb(), bild.GetPixel(1, 0).ToArgb())
+    End Sub
+
+    <Fact>
+    Public Sub ShowHist_DraggingTheHighLevelLeftBrightensThePicture()
+        Dim bild As New Bitmap(2, 1)
+        bild.SetPixel(0, 0, Color.FromArgb(100, 100, 100))
+        bild.SetPixel(1, 0, Color.FromArgb(200, 200, 200))
+        UI.Run(Sub()
+                   Dim hist As New form_showhistogram
+                   hist.ShowHist(bild)
+                   Dim breite As Integer = hist.ClientSize.Width
+                   UI.Maus(hist, "MouseDown", breite - 10, 5)
+                   UI.Maus(hist, "MouseUp", breite - 10 - breite * 100 \ 256, 5)
+                   hist.Close()
+               End Sub)
+        Assert.InRange(bild.GetPixel(0, 0).R, 150, 180)
+        Assert.Equal(Color.White.ToArgb(), bild.GetPixel(1, 0).ToArgb())
+    End Sub
+
+    <Fact>
+    Public Sub PicPanel_DrawsRulersAndRedrawsThemAfterResize()
+        UI.Run(Sub()
+                   Dim fenster As New Form
+                   Dim panel As New usc_picpanel1
+                   fenster.Controls.Add(panel)
+                   fenster.Show()
+                   Dim lineal As Bitmap = panel.PictureBox1.Image
+                   Assert.Equal(panel.PictureBox1.Size, lineal.Size)
+                   Assert.Equal(Color.Black.ToArgb(), lineal.GetPixel(25, 4).ToArgb())
+                   Assert.Equal(0, lineal.GetPixel(5, 4).A)
+                   Assert.Equal(Color.Black.ToArgb(), lineal.GetPixel(5, 10).ToArgb())
+                   panel.Width += 100
+                   Assert.Equal(panel.PictureBox1.Width, panel.PictureBox1.Image.Width)
+                   Assert.True(panel.PictureBox1.Image.Width > lineal.Width)
+                   UI.Maus(panel.Panel1, "MouseMove", 30, 40)
+                   fenster.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BrightNessAndContrast_ShiftAndSpreadTheLevels()
+        Dim bild As New Bitmap(3, 1)
+        bild.SetPixel(0, 0, Color.FromArgb(10, 10, 10))
+        bild.SetPixel(1, 0, Color.FromArgb(230, 230, 230))
+        bild.SetPixel(2, 0, Color.FromArgb(60, 60, 60))
+        clsGrafics.BrightNess(bild, 40)
+        Assert.Equal(Color.FromArgb(50, 50, 50).ToArgb(), bild.GetPixel(0, 0).ToArgb())
+        Assert.Equal(Color.White.ToArgb(), bild.GetPixel(1, 0).ToArgb())
+        clsGrafics.Contrast(bild, 30)
+        Assert.Equal(Color.Black.ToArgb(), bild.GetPixel(0, 0).ToArgb())
+        Assert.Equal(Color.FromArgb(72, 72, 72).ToArgb(), bild.GetPixel(2, 0).ToArgb())
+    End Sub
+End Class
