@@ -291,8 +291,9 @@ Public Class class_core
             Dim buffer(length) As Byte
             Runtime.InteropServices.Marshal.Copy(bmDat.Scan0, buffer, 0, length)
 
+            ' The fourth byte of each pixel is alpha: it stays, so the picture keeps its opacity.
             For i As Integer = 0 To length Step 1
-                buffer(i) = buffer(i) Xor 255
+                buffer(i) = buffer(i) Xor If(i Mod 4 = 3, 0, 255)
             Next
 
             Runtime.InteropServices.Marshal.Copy(buffer, 0, bmDat.Scan0, length)

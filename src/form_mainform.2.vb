@@ -283,11 +283,13 @@ Partial Public Class form_mainform
                 End If
             End Try
         End If
-        ' The window layout is stored even when the close was cancelled above.
+        ' The window layout is stored even when the close was cancelled above. Mono does not save
+        ' the settings on exit, so they are saved here.
         Try
             My.Settings.formstate = Me.WindowState
             My.Settings.formsize = Me.Size
             My.Settings.formpos = Me.Location
+            My.Settings.Save()
         Catch
 
         End Try
@@ -422,8 +424,9 @@ Partial Public Class form_mainform
                 Dim entpacker As New class_IconEntpacker
                 Dim iconwahl As New form_iconselect(entpacker.Extract(pfad, IconSize.Small), entpacker.Extract(pfad, IconSize.Large), pfad)
                 iconwahl.Show()
-            Catch ex As Exception
-                eventhandler.ShowError("Could not open File!", ex)
+            Catch
+                ' Under Mono shell32 is missing, and its exception has no TargetSite to report.
+                eventhandler.ShowError("Could not open File!")
             End Try
             Exit Sub
         End If

@@ -52,7 +52,7 @@ Partial Public Class form_mainform
             Try 'Wird angewendet wenn die Datei bereits gespeichert wurde
                 If speicherpfad.EndsWith(".bmp") Then 'Speichern als Bitmap
                     bild.Save(speicherpfad, System.Drawing.Imaging.ImageFormat.Bmp)
-                ElseIf speicherpfad.EndsWith(".jpg") Then 'Speichern als JPG-Bild
+                ElseIf speicherpfad.EndsWith(".jpg") Or speicherpfad.EndsWith(".jpeg") Then 'Speichern als JPG-Bild
                     bild.Save(speicherpfad, System.Drawing.Imaging.ImageFormat.Jpeg)
                 ElseIf speicherpfad.EndsWith(".png") Then 'Speichern als Png-Grafik
                     bild.Save(speicherpfad, System.Drawing.Imaging.ImageFormat.Png)
@@ -502,6 +502,8 @@ Partial Public Class form_mainform
         Try
             bildupdate(bild, True)
             ' FlipX mirrors the image left to right. The vertical order of rows stays the same.
+            ' Mono flips no bitmap that a Graphics was made for, so a clone is flipped.
+            bild = bild.Clone
             bild.RotateFlip(RotateFlipType.RotateNoneFlipX)
             bildupdate(bild, True)
         Catch

@@ -194,7 +194,7 @@ Public Class DialogTests
     <Fact>
     Public Sub ImageToAscii_ShowsAndSavesTheText()
         UI.Oeffnen(30, 20, Color.FromArgb(100, 100, 100))
-        Dim datei As String = IO.Path.Combine(IO.Path.GetTempPath(), "fototest_" & Guid.NewGuid().ToString("N") & ".txt")
+        Dim datei As String = UI.Temppfad(".txt")
         UI.Run(Sub()
                    Main.ImageASCIIToolStripMenuItem.PerformClick()
                    Dim f As form_picascii = Forms.form_picascii

@@ -4,25 +4,7 @@ Imports System.IO
 Public Class FileJobTests
     ' Error dialogs left open before a test are closed first.
     Public Sub New()
-        Fehler()
-    End Sub
-
-    Private Shared Function Temp(ByVal endung As String) As String
-        Return Path.Combine(Path.GetTempPath(), "fototest_" & Guid.NewGuid().ToString("N") & endung)
-    End Function
-
-    ' Closes the error dialogs the program opened and returns how many there were.
-    Private Shared Function Fehler() As Integer
-        Return UI.Run(Function()
-                          Dim offen = Application.OpenForms.OfType(Of form_errordialog)().ToList()
-                          offen.ForEach(Sub(f) f.Close())
-                          Return offen.Count
-                      End Function)
-    End Function
-
-    Private Shared Sub Farbe(ByVal erwartet As Color, ByVal ist As Color)
-        ' GIF and JPEG keep colours only roughly.
-        Assert.InRange(Math.Abs(CInt(erwartet.R) - ist.R) + Math.Abs(CInt(erwartet.G) - ist.G) + Math.Abs(CInt(erwartet.B) - ist.B), 0, 40)
+        UI.Fehlerdialoge()
     End Sub
 
     <Fact>
@@ -47,7 +29,7 @@ Public Class FileJobTests
                    Assert.Equal(zuletzt, Main.zpfadmenuitem.Text)
                    Assert.Equal(ebenen + 1, Main.ebenenanzahl)
                End Sub)
-        Assert.Equal(0, Fehler())
+        Assert.Equal(0, UI.Fehlerdialoge())
     End Sub
 
     <Fact>
@@ -55,7 +37,7 @@ Public Class FileJobTests
         Dim rot As String = UI.Bilddatei(20, 10, Color.Red)
         Dim gruen As String = UI.Bilddatei(40, 40, Color.Lime)
         Dim blau As String = UI.Bilddatei(20, 10, Color.Blue)
-        Dim gif As String = Temp(".gif")
+        Dim gif As String = UI.Temppfad(".gif")
         UI.Run(Sub()
                    Main.GIFAnimationToolStripMenuItem.PerformClick()
                    With Forms.form_gifanimator
@@ -67,7 +49,7 @@ Public Class FileJobTests
                        .Close()
                    End With
                End Sub)
-        Assert.Equal(0, Fehler())
+        Assert.Equal(0, UI.Fehlerdialoge())
         Using animation As New Bitmap(gif)
             Dim frames As New Imaging.FrameDimension(animation.FrameDimensionsList(0))
             Assert.Equal(3, animation.GetFrameCount(frames))
@@ -76,7 +58,7 @@ Public Class FileJobTests
             Dim farben() As Color = {Color.Red, Color.Lime, Color.Blue}
             For i As Integer = 0 To 2
                 animation.SelectActiveFrame(frames, i)
-                Farbe(farben(i), animation.GetPixel(10, 5))
+                UI.Aehnlich(farben(i), animation.GetPixel(10, 5))
             Next
         End Using
         Dim bytes() As Byte = File.ReadAllBytes(gif)
@@ -97,7 +79,7 @@ Public Class FileJobTests
     <InlineData(True)>
     <InlineData(False)>
     Public Sub GifAnimation_WritesTheLoopBlockOnlyWhenLooping(ByVal schleife As Boolean)
-        Dim gif As String = Temp(".gif")
+        Dim gif As String = UI.Temppfad(".gif")
         UI.Run(Sub()
                    Forms.form_gifanimator.bilderlist1.Items.Clear()
                    Forms.form_gifanimator.bilderlist1.Items.AddRange({UI.Bilddatei(5, 5, Color.Red), UI.Bilddatei(5, 5, Color.Blue)})
@@ -110,36 +92,36 @@ Public Class FileJobTests
 
     <Fact>
     Public Sub GifAnimation_WithoutPicturesShowsAnErrorAndWritesNothing()
-        Dim gif As String = Temp(".gif")
+        Dim gif As String = UI.Temppfad(".gif")
         UI.Run(Sub()
                    Forms.form_gifanimator.bilderlist1.Items.Clear()
                    Forms.form_gifanimator.AnimationSpeichern(gif)
                    Forms.form_gifanimator.Close()
                End Sub)
-        Assert.Equal(1, Fehler())
+        Assert.Equal(1, UI.Fehlerdialoge())
         Assert.False(File.Exists(gif))
     End Sub
 
     <Fact>
     Public Sub MobileExport_SavesThePictureScaledAsJpeg()
         UI.Oeffnen(100, 50, Color.Red)
-        Dim jpg As String = Temp(".jpg")
+        Dim jpg As String = UI.Temppfad(".jpg")
         UI.Run(Sub()
                    Main.MobileGeräteToolStripMenuItem.PerformClick()
                    Forms.form_mobiledevice.sizecombo1.SelectedItem = "176 x 220"
                    Forms.form_mobiledevice.Exportieren(jpg)
                    Forms.form_mobiledevice.Close()
                End Sub)
-        Assert.Equal(0, Fehler())
+        Assert.Equal(0, UI.Fehlerdialoge())
         Using bild As Image = Image.FromFile(jpg)
             Assert.Equal(Imaging.ImageFormat.Jpeg.Guid, bild.RawFormat.Guid)
             Assert.Equal(New Size(176, 220), bild.Size)
-            Farbe(Color.Red, CType(bild, Bitmap).GetPixel(88, 110))
+            UI.Aehnlich(Color.Red, CType(bild, Bitmap).GetPixel(88, 110))
         End Using
     End Sub
 
     Private Shared Function Ordner(ParamArray dateien() As String) As String
-        Dim pfad As String = Temp("")
+        Dim pfad As String = UI.Temppfad("")
         Directory.CreateDirectory(pfad)
         For Each datei As String In dateien
             File.Copy(UI.Bilddatei(4, 4, Color.Red), Path.Combine(pfad, datei))
@@ -173,9 +155,9 @@ Public Class FileJobTests
     Public Sub TransferImages_FolderWithoutPicturesOrMissingFolder()
         Dim ziel As String = Ordner()
         Assert.Equal("No pictures found in the source folder.", Uebertragen(Ordner("notiz.txt"), ziel))
-        Assert.Equal(0, Fehler())
+        Assert.Equal(0, UI.Fehlerdialoge())
         Assert.Equal("-", Uebertragen(Path.Combine(ziel, "fehlt"), ziel))
-        Assert.Equal(1, Fehler())
+        Assert.Equal(1, UI.Fehlerdialoge())
         Assert.Empty(Directory.GetFiles(ziel))
     End Sub
 
@@ -193,24 +175,24 @@ Public Class FileJobTests
         Dim tga As New List(Of Byte) From {0, 0, 2, 0, 0, 0, 0, 0, 0, 0, 0, 0, 3, 0, 2, 0, 24, 0}
         For i As Integer = 1 To 3 : tga.AddRange({0, 0, 255}) : Next
         For i As Integer = 1 To 3 : tga.AddRange({255, 0, 0}) : Next
-        Dim pfad As String = Temp(".tga")
+        Dim pfad As String = UI.Temppfad(".tga")
         File.WriteAllBytes(pfad, tga.ToArray())
         Dim bild As Bitmap = Oeffnen(pfad)
         Assert.Equal(New Size(3, 2), bild.Size)
         Assert.Equal(Color.Blue.ToArgb(), bild.GetPixel(2, 0).ToArgb())
         Assert.Equal(Color.Red.ToArgb(), bild.GetPixel(2, 1).ToArgb())
-        Assert.Equal(0, Fehler())
+        Assert.Equal(0, UI.Fehlerdialoge())
     End Sub
 
     <Fact>
     Public Sub OpenTga_ReadsGrayscale()
         ' 4 x 1, 8 bit grey.
-        Dim pfad As String = Temp(".tga")
+        Dim pfad As String = UI.Temppfad(".tga")
         File.WriteAllBytes(pfad, {0, 0, 3, 0, 0, 0, 0, 0, 0, 0, 0, 0, 4, 0, 1, 0, 8, 0, 50, 200, 1, 2})
         Dim bild As Bitmap = Oeffnen(pfad)
         Assert.Equal(Color.FromArgb(50, 50, 50).ToArgb(), bild.GetPixel(0, 0).ToArgb())
         Assert.Equal(Color.FromArgb(200, 200, 200).ToArgb(), bild.GetPixel(1, 0).ToArgb())
-        Assert.Equal(0, Fehler())
+        Assert.Equal(0, UI.Fehlerdialoge())
     End Sub
 
     ' A PSD file of the given planes (each breite x hoehe bytes), raw or with every row PackBits-packed.
@@ -236,7 +218,7 @@ Public Class FileJobTests
             Next
         Next
         b.AddRange(daten)
-        Dim pfad As String = Temp(".psd")
+        Dim pfad As String = UI.Temppfad(".psd")
         File.WriteAllBytes(pfad, b.ToArray())
         Return pfad
     End Function
@@ -253,7 +235,7 @@ Public Class FileJobTests
         Assert.Equal(Color.FromArgb(10, 30, 50).ToArgb(), bild.GetPixel(1, 0).ToArgb())
         Assert.Equal(Color.FromArgb(200, 0, 100).ToArgb(), bild.GetPixel(2, 0).ToArgb())
         Assert.Equal(Color.FromArgb(20, 40, 60).ToArgb(), bild.GetPixel(0, 1).ToArgb())
-        Assert.Equal(0, Fehler())
+        Assert.Equal(0, UI.Fehlerdialoge())
     End Sub
 
     <Fact>
@@ -261,16 +243,16 @@ Public Class FileJobTests
         Dim bild As Bitmap = Oeffnen(Psd(1, 2, 2, False, {0, 80, 160, 240}))
         Assert.Equal(Color.FromArgb(80, 80, 80).ToArgb(), bild.GetPixel(1, 0).ToArgb())
         Assert.Equal(Color.FromArgb(160, 160, 160).ToArgb(), bild.GetPixel(0, 1).ToArgb())
-        Assert.Equal(0, Fehler())
+        Assert.Equal(0, UI.Fehlerdialoge())
     End Sub
 
     <Theory>
     <InlineData(".psd")>
     <InlineData(".tga")>
     Public Sub OpenBrokenTgaOrPsd_ShowsAnError(ByVal endung As String)
-        Dim pfad As String = Temp(endung)
+        Dim pfad As String = UI.Temppfad(endung)
         File.WriteAllBytes(pfad, {1, 2, 3, 4, 5})
         Oeffnen(pfad)
-        Assert.Equal(1, Fehler())
+        Assert.Equal(1, UI.Fehlerdialoge())
     End Sub
 End Class

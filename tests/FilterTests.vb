@@ -5,7 +5,7 @@ Public Class FilterTests
 
     ' Opens a picture whose pixel (x, y) has the colour farbe(x, y), as File > Open does.
     Private Shared Sub Oeffnen(ByVal breite As Integer, ByVal hoehe As Integer, ByVal farbe As Func(Of Integer, Integer, Color))
-        Dim pfad As String = IO.Path.Combine(IO.Path.GetTempPath(), "fototest_" & Guid.NewGuid().ToString("N") & ".png")
+        Dim pfad As String = UI.Temppfad(".png")
         Using b As New Bitmap(breite, hoehe)
             For y As Integer = 0 To hoehe - 1
                 For x As Integer = 0 To breite - 1

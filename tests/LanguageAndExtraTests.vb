@@ -1,4 +1,3 @@
-Imports System.Net
 Imports System.Reflection
 
 Public Class LanguageTests
@@ -160,30 +159,20 @@ End Class
 Public Class UnreachedPartTests
     <Fact>
     Public Sub ClassUpdate_DownloadsTheLinkIntoTheFile()
-        Dim port As Integer = New Random().Next(20000, 40000)
         Dim daten As Byte() = {1, 2, 3, 250, 0, 42}
         Dim ziel As String = IO.Path.GetTempFileName()
-        Using server As New HttpListener
-            server.Prefixes.Add("http://127.0.0.1:" & port & "/")
-            server.Start()
-            Dim antwort = Task.Run(Sub()
-                                       Dim anfrage As HttpListenerContext = server.GetContext()
-                                       anfrage.Response.ContentLength64 = daten.Length
-                                       anfrage.Response.OutputStream.Write(daten, 0, daten.Length)
-                                       anfrage.Response.Close()
-                                   End Sub)
-            Dim update As New class_core.class_update("http://127.0.0.1:" & port & "/neu.bin", ziel)
-            update.updatethread.Start()
-            update.updatethread.Join()
-            antwort.Wait()
-            Assert.True(update.erfolgreich)
-        End Using
+        UI.Webserver(daten, Sub(adresse)
+                                Dim update As New class_core.class_update(adresse, ziel)
+                                update.updatethread.Start()
+                                update.updatethread.Join()
+                                Assert.True(update.erfolgreich)
+                            End Sub)
         Assert.Equal(daten, IO.File.ReadAllBytes(ziel))
     End Sub
 
     <Fact>
     Public Sub ClassUpdate_UnreachableLinkIsNoSuccess()
-        Dim ziel As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        Dim ziel As String = UI.Temppfad("")
         Dim update As New class_core.class_update("http://127.0.0.1:1/neu.bin", ziel)
         update.updatethread.Start()
         update.updatethread.Join()

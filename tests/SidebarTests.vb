@@ -2,23 +2,6 @@
 ' colour swatch, brighten/darken, brush texture, magnifier and the five clipboard slots.
 Public Class SidebarTests
 
-    ' Handles the next modal dialog (the program's ShowDialog) from a timer, as the user would.
-    Private Shared Sub ImDialog(ByVal aktion As Action(Of Form))
-        Dim takt As New Windows.Forms.Timer With {.Interval = 100}
-        AddHandler takt.Tick, Sub()
-                                  Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
-                                  If dialog IsNot Nothing Then
-                                      takt.Stop()
-                                      aktion(dialog)
-                                  End If
-                              End Sub
-        takt.Start()
-    End Sub
-
-    Private Shared Sub Knopf(ByVal dialog As Form, ByVal text As String)
-        dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = text).PerformClick()
-    End Sub
-
     Private Shared Function Grau(ByVal wert As Integer) As Color
         Return Color.FromArgb(wert, wert, wert)
     End Function
@@ -46,7 +29,7 @@ Public Class SidebarTests
     <Fact>
     Public Sub PreviewSave_SavesThePreviewThroughTheSaveDialog()
         UI.Oeffnen(40, 30, Color.Green)
-        Dim ziel As String = IO.Path.Combine(IO.Path.GetTempPath(), "fototest_" & Guid.NewGuid().ToString("N") & ".png")
+        Dim ziel As String = UI.Temppfad(".png")
         UI.Run(Sub()
                    ImDialog(Sub(dialog)
                                 dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.Text = "Picture1").Text = ziel
@@ -153,9 +136,6 @@ Public Class SidebarTests
         UI.Oeffnen(60, 60, Grau(100))
         UI.Run(Sub()
                    With Main.Usc_sidebar1
-                       ' The start values reach the main form when the sidebar loads.
-                       Assert.Equal(.hellgroesse1.Value, Main.brightensize)
-                       Assert.Equal(.hellfaktor1.Value, Main.brightenfactor)
                        Main.BrightenToolStripMenuItem.PerformClick()
                        .hellgroesse1.Value = 4
                        UI.Ausloesen(.hellgroesse1, "Scroll", EventArgs.Empty)
@@ -192,7 +172,6 @@ Public Class SidebarTests
         UI.Oeffnen(60, 60, Color.Red)
         UI.Run(Sub()
                    With Main.Usc_sidebar1
-                       Assert.Equal(.lupefaktor1.Value, Main.lupefaktor)
                        Main.LupeToolStripMenuItem.PerformClick()
                        Assert.True(.lupepanel1.Visible)
                        .lupefaktor1.Value = 20

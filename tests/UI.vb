@@ -48,6 +48,8 @@ Friend Module UI
         SyncLock aufgaben
             If uithread IsNot Nothing Then Return
             uithread = New Thread(Sub()
+                                      ' As in the program, a background worker reports back on this thread.
+                                      SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
                                       Dim takt As New Windows.Forms.Timer With {.Interval = 5}
                                       AddHandler takt.Tick, Sub()
                                                                 Dim aufgabe As Action = Nothing
@@ -74,9 +76,75 @@ Friend Module UI
         ziel.GetType().GetMethod("On" & ereignis, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(ziel, {args})
     End Sub
 
+    ' Handles the next modal dialog (the program's ShowDialog) from a timer, as the user would.
+    Public Sub ImDialog(ByVal aktion As Action(Of Form))
+        Dim takt As New Windows.Forms.Timer With {.Interval = 100}
+        Dim gesehen As Form = Nothing
+        AddHandler takt.Tick, Sub()
+                                  Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                                  ' A dialog is answered once it has been shown for a tick, when it has filled its lists.
+                                  If dialog IsNot Nothing AndAlso dialog Is gesehen Then
+                                      takt.Stop()
+                                      aktion(dialog)
+                                  End If
+                                  gesehen = dialog
+                              End Sub
+        takt.Start()
+    End Sub
+
+    Public Sub Knopf(ByVal dialog As Form, ByVal text As String)
+        dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = text).PerformClick()
+    End Sub
+
+    ' Answers the next file dialog with a file name, as typed into its name box and confirmed.
+    Public Sub Dateidialog(ByVal pfad As String)
+        ImDialog(Sub(dialog)
+                     dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown AndAlso c.GetType() Is GetType(ComboBox)).Text = pfad
+                     CType(dialog.AcceptButton, Button).PerformClick()
+                 End Sub)
+    End Sub
+
+    ' The files of one test run, in a folder of their own.
+    Private ReadOnly testordner As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "fototest_" & Guid.NewGuid().ToString("N"))).FullName
+
+    Public Function Temppfad(ByVal endung As String) As String
+        Return IO.Path.Combine(testordner, Guid.NewGuid().ToString("N") & endung)
+    End Function
+
+    ' Closes the error dialogs the program opened and returns how many there were.
+    Public Function Fehlerdialoge() As Integer
+        Return Run(Function()
+                       Dim offen = Application.OpenForms.OfType(Of form_errordialog)().ToList()
+                       offen.ForEach(Sub(f) f.Close())
+                       Return offen.Count
+                   End Function)
+    End Function
+
+    ' GIF and JPEG keep colours only roughly.
+    Public Sub Aehnlich(ByVal erwartet As Color, ByVal ist As Color)
+        Assert.InRange(Math.Abs(CInt(erwartet.R) - ist.R) + Math.Abs(CInt(erwartet.G) - ist.G) + Math.Abs(CInt(erwartet.B) - ist.B), 0, 40)
+    End Sub
+
+    ' Serves daten once on 127.0.0.1 while aktion runs with the address.
+    Public Sub Webserver(ByVal daten As Byte(), ByVal aktion As Action(Of String))
+        Dim port As Integer = New Random().Next(20000, 40000)
+        Using server As New Net.HttpListener
+            server.Prefixes.Add("http://127.0.0.1:" & port & "/")
+            server.Start()
+            Dim antwort = Tasks.Task.Run(Sub()
+                                             Dim anfrage As Net.HttpListenerContext = server.GetContext()
+                                             anfrage.Response.ContentLength64 = daten.Length
+                                             anfrage.Response.OutputStream.Write(daten, 0, daten.Length)
+                                             anfrage.Response.Close()
+                                         End Sub)
+            aktion("http://127.0.0.1:" & port & "/datei")
+            antwort.Wait()
+        End Using
+    End Sub
+
     ' A picture of one colour, saved as a PNG file in the temp folder.
     Public Function Bilddatei(ByVal breite As Integer, ByVal hoehe As Integer, ByVal farbe As Color, Optional ByVal endung As String = ".png") As String
-        Dim pfad As String = IO.Path.Combine(IO.Path.GetTempPath(), "fototest_" & Guid.NewGuid().ToString("N") & endung)
+        Dim pfad As String = Temppfad(endung)
         Using b As New Bitmap(breite, hoehe)
             Using g As Graphics = Graphics.FromImage(b)
                 g.Clear(farbe)
