@@ -12,7 +12,7 @@ Public Class form_colorfilter
     End Sub
 
     Private Sub form_farbfilter_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Aktualisieren()
+        TrackBar1_Scroll(sender, e)
         filterbitmap = form_mainform.bild.Clone
         setcolor = Color.White
     End Sub

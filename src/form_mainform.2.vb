@@ -446,6 +446,8 @@ Partial Public Class form_mainform
     Public Sub openimage(ByVal image As Bitmap, ByVal pfad As String, ByVal neu As Boolean)
         bildupdate(New Bitmap(image), True)
         picpanel1.Visible = True
+        ' Mono does not anchor a hidden panel, so the shown one takes the span of the two rulers.
+        picpanel1.SetBounds(linealbox1.Left, linealbox1.Bottom, linealbox1.Width, linealbox2.Bottom - linealbox1.Bottom)
         bildanzeige.Location = core.CenterImage(bild, picpanel1)
         bildsize = bild.Size
         loadPictureInfos(pfad)

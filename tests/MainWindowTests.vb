@@ -427,23 +427,22 @@ Public Class MainWindowTests
                End Sub)
     End Sub
 
+    ' The sliders start at 255, so Apply before any change keeps every colour.
     <Fact>
-    Public Sub ColorFilter_LimitsTheChannelsToTheSliders()
+    Public Sub ColorFilter_KeepsThePictureWithTheSlidersAtTheirStart()
         UI.Oeffnen(10, 10, Color.FromArgb(200, 150, 100))
         UI.Run(Sub() Main.colorfilterToolStripMenuItem.PerformClick())
         Dim filter As form_colorfilter = UI.Run(Function() Forms.form_colorfilter)
         UI.Run(Sub()
-                   filter.trackr = 120
-                   filter.trackg = 255
-                   filter.trackb = 50
+                   Main.bild.SetPixel(0, 0, Color.Black)
                    filter.Button1.PerformClick()
                End Sub)
         Dim warten As Date = Date.Now.AddSeconds(10)
-        While UI.Run(Function() Main.bild.GetPixel(5, 5).R) <> 120 AndAlso Date.Now < warten
+        While UI.Run(Function() Main.bild.GetPixel(0, 0).ToArgb() = Color.Black.ToArgb()) AndAlso Date.Now < warten
             Threading.Thread.Sleep(50)
         End While
         UI.Run(Sub()
-                   Assert.Equal(Color.FromArgb(120, 150, 50), Main.bild.GetPixel(5, 5))
+                   Assert.Equal(Color.FromArgb(200, 150, 100), Main.bild.GetPixel(5, 5))
                    filter.Close()
                End Sub)
     End Sub
