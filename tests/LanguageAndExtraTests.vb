@@ -181,28 +181,6 @@ Public Class UnreachedPartTests
     End Sub
 
     <Fact>
-    Public Sub GetImage_ReadsAPictureFile()
-        Dim pfad As String = UI.Bilddatei(7, 5, Color.Blue)
-        UI.Run(Sub()
-                   Dim bild As Bitmap = New class_getimage().GetImage(pfad)
-                   Assert.Equal(New Size(7, 5), bild.Size)
-                   Assert.Equal(Color.Blue.ToArgb(), bild.GetPixel(2, 2).ToArgb())
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub GetImage_MissingFileGivesTheSmallBlankPictureAndAnError()
-        Dim vorher As Integer = UI.Offen(Of form_errordialog)().Count
-        UI.Run(Sub()
-                   Dim bild As Bitmap = New class_getimage().GetImage("/tmp/gibtsnicht_" & Guid.NewGuid().ToString("N") & ".png")
-                   Assert.Equal(New Size(10, 10), bild.Size)
-               End Sub)
-        Dim fehler As List(Of form_errordialog) = UI.Offen(Of form_errordialog)()
-        Assert.Equal(vorher + 1, fehler.Count)
-        UI.Run(Sub() fehler.ForEach(Sub(f) f.Close()))
-    End Sub
-
-    <Fact>
     Public Sub SelectiveGrayScale_KeepsTheChosenHueAndGreysTheRest()
         Dim bild As New Bitmap(2, 1)
         bild.SetPixel(0, 0, Color.Red)

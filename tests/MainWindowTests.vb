@@ -108,7 +108,11 @@ Public Class MainWindowTests
     Public Sub Open_ABrokenFileShowsTheErrorDialog()
         Dim pfad As String = UI.Temppfad(".png")
         IO.File.WriteAllText(pfad, "no picture")
-        UI.Run(Sub() Main.openimage(pfad, True))
+        ' The loader gives its small blank picture instead.
+        Assert.Equal(New Size(10, 10), UI.Run(Function()
+                                                   Main.openimage(pfad, True)
+                                                   Return Main.bild.Size
+                                               End Function))
         Dim fehler As form_errordialog = UI.Offen(Of form_errordialog)().Single()
         Assert.Equal("Could not open File!", UI.Run(Function() fehler.textlbl1.Text))
     End Sub
