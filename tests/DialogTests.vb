@@ -3,15 +3,6 @@ Imports System.Drawing.Imaging
 ' The colour and image dialogs, each opened from its menu item on the main window's picture.
 Public Class DialogTests
 
-    ' Waits on the test thread until a dialog's background worker has finished.
-    Private Shared Sub Warten(ByVal fertig As Func(Of Boolean))
-        Dim bis As Date = Now.AddSeconds(60)
-        Do Until UI.Run(fertig)
-            If Now > bis Then Throw New TimeoutException()
-            Threading.Thread.Sleep(20)
-        Loop
-    End Sub
-
     Private Shared Sub Gleich(ByVal r As Integer, ByVal g As Integer, ByVal b As Integer, ByVal farbe As Color)
         Assert.InRange(farbe.R, r - 1, r + 1)
         Assert.InRange(farbe.G, g - 1, g + 1)
@@ -28,7 +19,7 @@ Public Class DialogTests
                                                Forms.form_colorfilter.Button1.PerformClick()
                                                Return Forms.form_colorfilter
                                            End Function)
-        Warten(Function() Not f.bg1.IsBusy)
+        UI.Warten(Function() Not f.bg1.IsBusy)
         UI.Run(Sub()
                    Gleich(120, 150, 100, Main.bild.GetPixel(3, 3))
                    f.Close()
@@ -130,7 +121,7 @@ Public Class DialogTests
                                              einstellen(Forms.form_transform)
                                              Return Forms.form_transform
                                          End Function)
-        Warten(Function() Not f.bg1.IsBusy)
+        UI.Warten(Function() Not f.bg1.IsBusy)
         Return f
     End Function
 

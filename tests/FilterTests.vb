@@ -3,26 +3,9 @@ Public Class FilterTests
     Private Shared ReadOnly Schwarz As Integer = Color.Black.ToArgb()
     Private Shared ReadOnly Weiss As Integer = Color.White.ToArgb()
 
-    ' Opens a picture whose pixel (x, y) has the colour farbe(x, y), as File > Open does.
-    Private Shared Sub Oeffnen(ByVal breite As Integer, ByVal hoehe As Integer, ByVal farbe As Func(Of Integer, Integer, Color))
-        Dim pfad As String = UI.Temppfad(".png")
-        Using b As New Bitmap(breite, hoehe)
-            For y As Integer = 0 To hoehe - 1
-                For x As Integer = 0 To breite - 1
-                    b.SetPixel(x, y, farbe(x, y))
-                Next
-            Next
-            b.Save(pfad, Imaging.ImageFormat.Png)
-        End Using
-        UI.Run(Sub()
-                   Main.dateipfad = pfad
-                   Main.openimage(pfad, True)
-               End Sub)
-    End Sub
-
     ' Black left of column grenze, white from it on.
     Private Shared Sub Stufe(ByVal breite As Integer, ByVal hoehe As Integer, ByVal grenze As Integer)
-        Oeffnen(breite, hoehe, Function(x, y) If(x < grenze, Color.Black, Color.White))
+        UI.Oeffnen(breite, hoehe, Function(x, y) If(x < grenze, Color.Black, Color.White))
     End Sub
 
     ' The main window's picture as ARGB values, row by row.
@@ -68,7 +51,7 @@ Public Class FilterTests
     <InlineData(4, "form_timemachine")>
     <InlineData(5, "form_pixelate")>
     Public Sub Dialog_ApplyChangesThePicture_RestoreBringsItBack_CloseCloses(ByVal menu As Integer, ByVal name As String)
-        Oeffnen(41, 41, Function(x, y) If((x \ 5 + y \ 5) Mod 2 = 0, Color.Black, Color.White))
+        UI.Oeffnen(41, 41, Function(x, y) If((x \ 5 + y \ 5) Mod 2 = 0, Color.Black, Color.White))
         Dim vorher As Integer(,) = Pixel()
         Dim dialog As Form = Anwenden(Function() {Main.SwirlToolStripMenuItem, Main.MoireToolStripMenuItem, Main.WavesToolStripMenuItem2, Main.NoiseToolStripMenuItem1, Main.TimeMachineToolStripMenuItem, Main.PixelateToolStripMenuItem}(menu), name)
         Assert.NotEqual(vorher, Pixel())
@@ -97,7 +80,7 @@ Public Class FilterTests
 
     <Fact>
     Public Sub Pixelate_GivesBlocksOfTheirMeanColour_AlsoTheCutOnesAtTheBorder()
-        Oeffnen(10, 6, Function(x, y) Color.FromArgb(x * 20, y * 30, 0))
+        UI.Oeffnen(10, 6, Function(x, y) Color.FromArgb(x * 20, y * 30, 0))
         Dim dialog As Form = Anwenden(Function() Main.PixelateToolStripMenuItem, "form_pixelate", 4)
         Dim p As Integer(,) = Pixel()
         For y As Integer = 0 To 5
@@ -130,7 +113,7 @@ Public Class FilterTests
 
     <Fact>
     Public Sub TimeWarp_ShowsAtDistanceDThePointAtFactorTimesRootOfD()
-        Oeffnen(41, 41, Function(x, y) Color.FromArgb(x * 5, 0, 0))
+        UI.Oeffnen(41, 41, Function(x, y) Color.FromArgb(x * 5, 0, 0))
         Dim dialog As Form = Anwenden(Function() Main.TimeMachineToolStripMenuItem, "form_timemachine", 2)
         Dim p As Integer(,) = Pixel()
         Assert.Equal(Color.FromArgb(100, 0, 0).ToArgb(), p(20, 20))
@@ -169,7 +152,7 @@ Public Class FilterTests
 
     ' Edge-Detect > Custom on a fresh picture: chooses the method by index, sets type and threshold.
     Private Shared Function Kante(ByVal methode As Integer, ByVal typ As Decimal, ByVal schwelle As Decimal, ByVal links As Color, ByVal rechts As Color) As Integer(,)
-        Oeffnen(20, 10, Function(x, y) If(x < 10, links, rechts))
+        UI.Oeffnen(20, 10, Function(x, y) If(x < 10, links, rechts))
         UI.Run(Sub()
                    Main.EdgeCustomToolStripMenuItem.PerformClick()
                    With UI.Forms.form_edgedetect

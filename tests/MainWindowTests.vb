@@ -6,22 +6,9 @@ Public Class MainWindowTests
     End Sub
 
     ' A picture with a colour gradient, so every filter has something to change.
-    Private Shared Function Verlauf() As String
-        Dim pfad As String = UI.Temppfad(".png")
-        Using b As New Bitmap(20, 20)
-            For x As Integer = 0 To 19
-                For y As Integer = 0 To 19
-                    b.SetPixel(x, y, Color.FromArgb(x * 12, 100 + y * 5, 250 - x * 10))
-                Next
-            Next
-            b.Save(pfad, Imaging.ImageFormat.Png)
-        End Using
-        UI.Run(Sub()
-                   Main.dateipfad = pfad
-                   Main.openimage(pfad, True)
-               End Sub)
-        Return pfad
-    End Function
+    Private Shared Sub Verlauf()
+        UI.Oeffnen(20, 20, Function(x, y) Color.FromArgb(x * 12, 100 + y * 5, 250 - x * 10))
+    End Sub
 
     Private Shared Function Menue(ByVal name As String) As ToolStripMenuItem
         Return CType(GetType(form_mainform).GetProperty(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(Main), ToolStripMenuItem)
@@ -437,14 +424,8 @@ Public Class MainWindowTests
         UI.Oeffnen(10, 10, Color.FromArgb(200, 150, 100))
         UI.Run(Sub() Main.colorfilterToolStripMenuItem.PerformClick())
         Dim filter As form_colorfilter = UI.Run(Function() Forms.form_colorfilter)
-        UI.Run(Sub()
-                   Main.bild.SetPixel(0, 0, Color.Black)
-                   filter.Button1.PerformClick()
-               End Sub)
-        Dim warten As Date = Date.Now.AddSeconds(10)
-        While UI.Run(Function() Main.bild.GetPixel(0, 0).ToArgb() = Color.Black.ToArgb()) AndAlso Date.Now < warten
-            Threading.Thread.Sleep(50)
-        End While
+        UI.Run(Sub() filter.Button1.PerformClick())
+        UI.Warten(Function() Not filter.bg1.IsBusy)
         UI.Run(Sub()
                    Assert.Equal(Color.FromArgb(200, 150, 100), Main.bild.GetPixel(5, 5))
                    filter.Close()

@@ -31,10 +31,7 @@ Public Class SidebarTests
         UI.Oeffnen(40, 30, Color.Green)
         Dim ziel As String = UI.Temppfad(".png")
         UI.Run(Sub()
-                   ImDialog(Sub(dialog)
-                                dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.Text = "Picture1").Text = ziel
-                                Knopf(dialog, "Save")
-                            End Sub)
+                   UI.Dateidialog(ziel)
                    Main.Usc_sidebar1.vorschaubildspeichern.PerformClick()
                End Sub)
         Using gespeichert As New Bitmap(ziel)

@@ -156,13 +156,35 @@ Friend Module UI
 
     ' Opens a new picture of one colour in the main window, as File > Open does, and returns its path.
     Public Function Oeffnen(ByVal breite As Integer, ByVal hoehe As Integer, ByVal farbe As Color) As String
-        Dim pfad As String = Bilddatei(breite, hoehe, farbe)
+        Return Oeffnen(breite, hoehe, Function(x, y) farbe)
+    End Function
+
+    ' Opens a picture whose pixel (x, y) has the colour farbe(x, y), as File > Open does.
+    Public Function Oeffnen(ByVal breite As Integer, ByVal hoehe As Integer, ByVal farbe As Func(Of Integer, Integer, Color)) As String
+        Dim pfad As String = Temppfad(".png")
+        Using b As New Bitmap(breite, hoehe)
+            For y As Integer = 0 To hoehe - 1
+                For x As Integer = 0 To breite - 1
+                    b.SetPixel(x, y, farbe(x, y))
+                Next
+            Next
+            b.Save(pfad, Imaging.ImageFormat.Png)
+        End Using
         Run(Sub()
                 Main.dateipfad = pfad
                 Main.openimage(pfad, True)
             End Sub)
         Return pfad
     End Function
+
+    ' Waits on the test thread until a dialog's background worker has finished.
+    Public Sub Warten(ByVal fertig As Func(Of Boolean))
+        Dim bis As Date = Now.AddSeconds(60)
+        Do Until Run(fertig)
+            If Now > bis Then Throw New TimeoutException()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
 
     ' The open forms of a type, for dialogs the program shows with Show().
     Public Function Offen(Of T As Form)() As List(Of T)
