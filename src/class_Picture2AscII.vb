@@ -80,8 +80,8 @@ Public Class class_Picture2AscII
                 For xScan As Integer = 0 To pWidth - 1 Step pixelX
                     Dim red As Integer = 0
                     Dim count As Integer = 0
-                    For yVal As Integer = 0 To pixelY
-                        For xVal As Integer = 0 To pixelX
+                    For yVal As Integer = 0 To pixelY - 1
+                        For xVal As Integer = 0 To pixelX - 1
                             ' Edge blocks are clipped to the image. Offset 0,0 always lies
                             ' inside it, so count is at least 1 below.
                             If (xScan + xVal < pWidth) AndAlso (yScan + yVal < pHeight) Then

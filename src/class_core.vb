@@ -452,7 +452,7 @@ Public Class class_core
         Public Sub Smoothing(ByVal bmp As Bitmap)
             Dim effect As New class_effectfunctions
             With effect
-                .Teiler = 8
+                .Teiler = 9
                 .Matrix(0, 0) = 1 : .Matrix(1, 0) = 1 : .Matrix(2, 0) = 1
                 .Matrix(0, 1) = 1 : .Matrix(1, 1) = 1 : .Matrix(2, 1) = 1
                 .Matrix(0, 2) = 1 : .Matrix(1, 2) = 1 : .Matrix(2, 2) = 1

@@ -43,7 +43,7 @@ Public Class clsGrafics
             'sie gibt die Sperrung des Bitmaps an und das Format ist wichtig,
             'da wir hier das 8Bit Lockbits benutzen können
             Dim BitmapData As BitmapData = Daten.LockBits(zuSperrenderBereich, _
-                ImageLockMode.ReadWrite, PixelFormat.Format24bppRgb)
+                ImageLockMode.ReadOnly, PixelFormat.Format24bppRgb)
 
             'Angeben der Breite des Bitmaps um -> (Anzahl Pixel = Bytes)
             'Threadstart: Pointer (Zeiger) wird initialisiert auf die Startposition
@@ -56,11 +56,11 @@ Public Class clsGrafics
                 'For-next für die Breite (X) des Bitmaps "pro" Punkt
                 For x = 0 To b.Width - 1
                     'Lesen (auslesen) der Werte sogleich mit Zeigererhöhung
-                    r = Marshal.ReadByte(threaddarstellung, pointer)
+                    r = Marshal.ReadByte(threaddarstellung, pointer + 2)
                     Histo.HistRed(r) += 1
                     g = Marshal.ReadByte(threaddarstellung, pointer + 1)
                     Histo.HistGreen(g) += 1
-                    bl = Marshal.ReadByte(threaddarstellung, pointer + 2)
+                    bl = Marshal.ReadByte(threaddarstellung, pointer)
                     Histo.HistBlue(bl) += 1
 
                     ' The weights add up to 256, so the result stays within 0..255. Example:

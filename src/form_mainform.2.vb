@@ -444,7 +444,10 @@ Partial Public Class form_mainform
     ''' recently opened file, a layer and a log entry; a restore only reloads.
     ''' </summary>
     Public Sub openimage(ByVal image As Bitmap, ByVal pfad As String, ByVal neu As Boolean)
-        bildupdate(New Bitmap(image), True)
+        Dim kopie As New Bitmap(image)
+        ' The copy keeps the file's resolution; a picture made under Mono has none (0), which SetResolution refuses.
+        If image.HorizontalResolution > 0 Then kopie.SetResolution(image.HorizontalResolution, image.VerticalResolution)
+        bildupdate(kopie, True)
         picpanel1.Visible = True
         ' Mono does not anchor a hidden panel, so the shown one takes the span of the two rulers.
         picpanel1.SetBounds(linealbox1.Left, linealbox1.Bottom, linealbox1.Width, linealbox2.Bottom - linealbox1.Bottom)

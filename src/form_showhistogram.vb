@@ -34,6 +34,7 @@ Public Class form_showhistogram
         h = clsGrafics.GetHistogram(b)
         _picOrig = b
         _PicBackup = New Bitmap(b)
+        Usc_histogram1.ShowHist(b)
         Me.Show()
         Me.Invalidate()
     End Sub

@@ -103,9 +103,9 @@ Public Class DialogTests
                    Main.LinearToolStripMenuItem.PerformClick()
                    Forms.form_linear.winkelvalue.Value = 45
                    Forms.form_linear.Button1.PerformClick()
-                   ' The top edge moves 20 to the right; the corner it leaves is empty.
+                   ' The top edge moves 20 to the right; the corner it leaves is transparent.
                    Assert.Equal(New Size(60, 20), Main.bild.Size)
-                   Assert.Equal(0, Main.bild.GetPixel(0, 0).R)
+                   Assert.Equal(0, Main.bild.GetPixel(0, 0).A)
                    Assert.Equal(255, Main.bild.GetPixel(40, 2).R)
                    Forms.form_linear.RadioButton2.Checked = True
                    Forms.form_linear.Button1.PerformClick()
@@ -184,7 +184,8 @@ Public Class DialogTests
 
     <Fact>
     Public Sub ImageToAscii_ShowsAndSavesTheText()
-        UI.Oeffnen(30, 20, Color.FromArgb(100, 100, 100))
+        ' The first block black, the rest grey 100.
+        UI.Oeffnen(30, 20, Function(x, y) If(x < 10, Color.Black, Color.FromArgb(100, 100, 100)))
         Dim datei As String = UI.Temppfad(".txt")
         UI.Run(Sub()
                    Main.ImageASCIIToolStripMenuItem.PerformClick()
@@ -192,15 +193,15 @@ Public Class DialogTests
                    f.columnsvalue.Value = 3
                    f.rowsvalue.Value = 2
                    f.Button1.PerformClick()
-                   ' Blocks of 10 by 10 pixels; grey 100 is character 15 of the table.
-                   Assert.Equal("sss" & vbCrLf & "sss" & vbCrLf, f.TextBox1.Text)
+                   ' Blocks of 10 by 10 pixels; black is the last character, grey 100 character 15.
+                   Assert.Equal("Mss" & vbCrLf & "Mss" & vbCrLf, f.TextBox1.Text)
                    Assert.True(f.Button2.Enabled)
                    ' What the save dialog does when the user confirms a file name.
                    f.SaveFileDialog1.FileName = datei
                    GetType(FileDialog).GetMethod("OnFileOk", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.SaveFileDialog1, {New ComponentModel.CancelEventArgs()})
                    f.Close()
                End Sub)
-        Assert.Equal("sss" & vbCrLf & "sss" & vbCrLf, IO.File.ReadAllText(datei))
+        Assert.Equal("Mss" & vbCrLf & "Mss" & vbCrLf, IO.File.ReadAllText(datei))
     End Sub
 End Class
 

@@ -200,9 +200,10 @@ Public Class UnreachedPartTests
         UI.Run(Sub()
                    Dim hist As New form_showhistogram
                    hist.ShowHist(bild)
-                   Dim breite As Integer = hist.ClientSize.Width
-                   UI.Maus(hist, "MouseDown", breite - 10, 5)
-                   UI.Maus(hist, "MouseUp", breite - 10 - breite * 100 \ 256, 5)
+                   ' The levels are dragged on the histogram control that fills the window.
+                   Dim breite As Integer = hist.Usc_histogram1.ClientSize.Width
+                   UI.Maus(hist.Usc_histogram1, "MouseDown", breite - 10, 5)
+                   UI.Maus(hist.Usc_histogram1, "MouseUp", breite - 10 - breite * 100 \ 256, 5)
                    hist.Close()
                End Sub)
         Assert.InRange(bild.GetPixel(0, 0).R, 150, 180)
@@ -227,6 +228,19 @@ Public Class UnreachedPartTests
                    UI.Maus(panel.Panel1, "MouseMove", 30, 40)
                    fenster.Close()
                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GetHistogram_CountsEachChannelAndLeavesThePicture()
+        Dim bild As New Bitmap(2, 1)
+        bild.SetPixel(0, 0, Color.Blue)
+        bild.SetPixel(1, 0, Color.FromArgb(100, 0, 0, 255))
+        Dim h As Histogram = clsGrafics.GetHistogram(bild)
+        Assert.Equal(2L, h.HistBlue(255))
+        Assert.Equal(2L, h.HistRed(0))
+        ' Grey weighs blue 28 of 256.
+        Assert.Equal(2L, h.HistGrey(28))
+        Assert.Equal(100, bild.GetPixel(1, 0).A)
     End Sub
 
     <Fact>

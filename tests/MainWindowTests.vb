@@ -357,14 +357,23 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub Properties_ShowsSizeAndPathOfThePicture()
-        Dim pfad As String = UI.Oeffnen(33, 22, Color.Red)
-        UI.Run(Sub() Main.PropertiesToolStripMenuItem.PerformClick())
+    Public Sub Properties_ShowsSizeResolutionAndPathOfThePicture()
+        Dim pfad As String = UI.Temppfad(".jpg")
+        Call New Bitmap(33, 22).Save(pfad, Imaging.ImageFormat.Jpeg)
+        ' The JFIF header's density becomes 150 dots per inch; Mono writes none.
+        Dim daten As Byte() = IO.File.ReadAllBytes(pfad)
+        daten(13) = 1 : daten(15) = 150 : daten(17) = 150
+        IO.File.WriteAllBytes(pfad, daten)
+        UI.Run(Sub()
+                   Main.openimage(pfad, True)
+                   Main.PropertiesToolStripMenuItem.PerformClick()
+               End Sub)
         Dim eigenschaften As form_imageattributes = UI.Offen(Of form_imageattributes)().Single()
         UI.Run(Sub()
                    Assert.Equal("Width/Height: 33 x 22", eigenschaften.Label2.Text)
+                   Assert.Equal("Resolution: 150 Pixel/Zoll", eigenschaften.Label3.Text)
                    Assert.Equal("Path: " & pfad, eigenschaften.Label5.Text)
-                   Assert.Equal("Extension: .png", eigenschaften.Label6.Text)
+                   Assert.Equal("Extension: .jpg", eigenschaften.Label6.Text)
                    eigenschaften.Close()
                End Sub)
     End Sub
@@ -385,8 +394,6 @@ Public Class MainWindowTests
     <InlineData("BlueToolStripMenuItem", 36, 150, 255, 180, 150, 227)>
     <InlineData("More1ToolStripMenuItem", 70, 180, 232, 203, 180, 137)>
     <InlineData("Less1ToolStripMenuItem", 6, 89, 190, 128, 89, 40)>
-    <InlineData("Blur1ToolStripMenuItem1", 40, 169, 248, 202, 169, 112)>
-    <InlineData("BlureMoreToolStripMenuItem", 45, 190, 255, 228, 190, 126)>
     <InlineData("Brighten11ToolStripMenuItem", 112, 255, 255, 255, 255, 255)>
     <InlineData("Brighten2ToolStripMenuItem", 212, 255, 255, 255, 255, 255)>
     <InlineData("EmbossGrayToolStripMenuItem", 127, 127, 127, 127, 127, 127)>
@@ -399,13 +406,15 @@ Public Class MainWindowTests
                End Sub)
     End Sub
 
-    ' A straight gradient has no edges, so sharpen and gauss leave it; beside a white spot they
+    ' A straight gradient has no edges, so sharpen, blur and gauss leave it; beside a white spot they
     ' darken or brighten.
     <Theory>
     <InlineData("Sharpen1ToolStripMenuItem1", False)>
     <InlineData("SharpenMoreToolStripMenuItem", False)>
+    <InlineData("Blur1ToolStripMenuItem1", True)>
+    <InlineData("BlureMoreToolStripMenuItem", True)>
     <InlineData("GaussBlurToolStripMenuItem", True)>
-    Public Sub SharpenAndGauss_ChangeOnlyBesideASpot(ByVal menuname As String, ByVal heller As Boolean)
+    Public Sub SharpenBlurAndGauss_ChangeOnlyBesideASpot(ByVal menuname As String, ByVal heller As Boolean)
         Verlauf()
         UI.Run(Sub()
                    Dim gerade As Color = Main.bild.GetPixel(3, 10)
