@@ -134,6 +134,10 @@ Public Class form_importmatrix
 
     End Sub
 
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Me.Close()
+    End Sub
+
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
         eventhandler.ShowHelp("Funktion zum Importieren 24-stelliger Binärwerte für benutzerdefinierte Effekte.")
     End Sub

@@ -155,9 +155,13 @@ Partial Public Class form_mainform
     '---------------------------- BEARBEITEN -> KOPIEREN in die ZWISCHENABLAGE
     Private Sub KopierenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KopierenToolStripMenuItem.Click
         Try
-            ' Clipboard.SetImage throws when the clipboard cannot be written to, and the message
+            ' SetDataObject throws when the clipboard cannot be written to, and the message
             ' is shown to the user.
-            Clipboard.SetImage(bild)
+            Dim daten As New DataObject
+            daten.SetImage(bild)
+            ' Mono gives a picture back to this program only under a format of its own.
+            daten.SetData(GetType(Bitmap), bild.Clone)
+            Clipboard.SetDataObject(daten, True)
         Catch ex As Exception
             eventhandler.ShowError("Cannot save picture in Clipboard!", ex)
         End Try
@@ -166,7 +170,7 @@ Partial Public Class form_mainform
         ' The ContainsImage check ensures object_create is only called when the clipboard really
         ' holds an image.
         If Clipboard.ContainsImage Then
-            object_create(Clipboard.GetImage, 0, 0)
+            object_create(If(Clipboard.GetImage, Clipboard.GetData(GetType(Bitmap).FullName)), 0, 0)
         End If
     End Sub
     Private Sub PasteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem.Click

@@ -361,6 +361,8 @@ Partial Public Class form_mainform
             ' The chosen settings are copied before Print, or the document would print with its
             ' own settings.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            ' Mono's preview leaves its own print controller on the document, which prints nothing.
+            PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
             PrintDocument1.Print()
         End If
     End Sub
@@ -446,5 +448,10 @@ Partial Public Class form_mainform
 
     Private Sub DarkenToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles DarkenToolStripMenuItem.Click
         toolhandler.ToolDarken()
+    End Sub
+
+    Private Sub brightenbut1_Click(sender As System.Object, e As System.EventArgs) Handles brightenbut1.Click
+        ' A click on either part of the split button opens Brighten and Darken; under Mono its arrow opens nothing.
+        brightenbut1.ShowDropDown()
     End Sub
 End Class

@@ -19,7 +19,11 @@ Public Class usc_sidebar
 
     Private Sub vorschaubildzwischenablage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles vorschaubildzwischenablage.Click
         Try
-            Clipboard.SetImage(vorschaupic.Image)
+            Dim daten As New DataObject
+            daten.SetImage(vorschaupic.Image)
+            ' Mono gives a picture back to this program only under a format of its own.
+            daten.SetData(GetType(Bitmap), vorschaupic.Image.Clone)
+            Clipboard.SetDataObject(daten, True)
         Catch ex As Exception
             eventhandler.ShowError("Cannot save picture in Clipboard!", ex)
         End Try
@@ -77,10 +81,10 @@ Public Class usc_sidebar
     End Sub
 
     Private Sub slot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles slot1.Click, slot2.Click, slot3.Click, slot4.Click, slot5.Click
-        'Ein belegter Platz wird als verschiebbares Objekt ins Bild eingefügt
+        'Ein belegter Platz gibt sein Bild als das Bild zurück, das bearbeitet wird
         Dim platz As PictureBox = CType(sender, PictureBox)
         If platz.Image IsNot Nothing Then
-            form_mainform.object_create(New Bitmap(platz.Image), 0, 0)
+            form_mainform.bildupdate(New Bitmap(platz.Image), True)
         End If
     End Sub
 

@@ -255,13 +255,14 @@ Public Class MainWindowTests
                End Sub)
         Assert.Same(UI.Run(Function() Main.PrintDocument1), vorschau.Document)
         Assert.Equal(0, UI.Fehlerdialoge())
-        Dim gedruckt As Boolean = False
+        ' The stand-in printer writes each job as a PDF file into ~/PDF.
+        Dim pdf As New IO.DirectoryInfo(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF"))
+        Dim vorher As Integer = If(pdf.Exists, pdf.GetFiles().Length, 0)
         UI.Run(Sub()
-                   AddHandler Main.PrintDocument1.EndPrint, Sub() gedruckt = True
                    UI.ImDialog(Sub(dialog) UI.Knopf(dialog, "OK"))
                    Main.DruckenToolStripMenuItem.PerformClick()
                End Sub)
-        Assert.True(gedruckt)
+        UI.Warten(Function() IO.Directory.Exists(pdf.FullName) AndAlso pdf.GetFiles().Length > vorher)
         Assert.Equal(0, UI.Fehlerdialoge())
     End Sub
 
@@ -270,13 +271,24 @@ Public Class MainWindowTests
 #Region "Edit and View"
 
     <Fact>
-    Public Sub Copy_PutsThePictureOnTheClipboard()
-        UI.Oeffnen(10, 10, Color.Red)
+    Public Sub CopyThenPasteFromClipboard_GivesTheCopiedPictureAsOverlayThatAPressBesidePlaces()
+        UI.Oeffnen(40, 40, Function(x, y) If(x < 20, Color.Red, Color.Blue))
         UI.Run(Sub()
                    Clipboard.Clear()
                    Main.KopierenToolStripMenuItem.PerformClick()
-                   ' Mono's Clipboard.GetImage gives Nothing even for an image it holds.
                    Assert.True(Clipboard.ContainsImage())
+                   Main.MausToolStripMenuItem.PerformClick()
+                   Main.FromClipboardToolStripMenuItem.PerformClick()
+                   ' The overlay, dragged 10 to the right, is placed by a press beside it.
+                   Dim overlay As usc_objecthandler = Main.bildanzeige.Controls.OfType(Of usc_objecthandler)().Single()
+                   UI.Maus(overlay, "MouseDown", 5, 5)
+                   UI.Maus(overlay, "MouseMove", 15, 5)
+                   UI.Maus(Main.bildanzeige, "MouseDown", 5, 30)
+                   UI.Maus(Main.bildanzeige, "MouseUp", 5, 30)
+                   Assert.Empty(Main.bildanzeige.Controls)
+                   Assert.Equal(Color.Red.ToArgb(), Main.bild.GetPixel(5, 5).ToArgb())
+                   Assert.Equal(Color.Red.ToArgb(), Main.bild.GetPixel(25, 5).ToArgb())
+                   Assert.Equal(Color.Blue.ToArgb(), Main.bild.GetPixel(35, 5).ToArgb())
                End Sub)
     End Sub
 
@@ -493,6 +505,18 @@ Public Class MainWindowTests
                    Forms.form_importmatrix.Button1.PerformClick()
                    Forms.form_importmatrix.Button2.PerformClick()
                    Assert.Equal(Color.FromArgb(100, 0, 200), Main.bild.GetPixel(5, 5))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ImportEffect_CancelClosesAndKeepsThePicture()
+        UI.Oeffnen(10, 10, Color.FromArgb(100, 150, 200))
+        UI.Run(Sub()
+                   Main.ImportEffectToolStripMenuItem1.PerformClick()
+                   Dim f As form_importmatrix = Forms.form_importmatrix
+                   f.Button3.PerformClick()
+                   Assert.True(f.IsDisposed)
+                   Assert.Equal(Color.FromArgb(100, 150, 200), Main.bild.GetPixel(5, 5))
                End Sub)
     End Sub
 

@@ -41,13 +41,17 @@ Public Class SidebarTests
     End Sub
 
     <Fact>
-    Public Sub PreviewCopy_PutsThePreviewOnTheClipboard()
+    Public Sub PreviewCopy_PutsThePreviewOnTheClipboardForPaste()
         UI.Oeffnen(40, 30, Color.Red)
         UI.Run(Sub()
                    Clipboard.Clear()
                    Main.Usc_sidebar1.vorschaubildzwischenablage.PerformClick()
-                   ' Mono's Clipboard.GetImage gives Nothing even for an image it holds.
                    Assert.True(Clipboard.ContainsImage())
+                   Main.bildanzeige.Controls.Clear()
+                   Main.FromClipboardToolStripMenuItem.PerformClick()
+                   Dim overlay As usc_objecthandler = Main.bildanzeige.Controls.OfType(Of usc_objecthandler)().Single()
+                   Assert.Equal(Color.Red.ToArgb(), CType(overlay.BackgroundImage, Bitmap).GetPixel(2, 2).ToArgb())
+                   Main.bildanzeige.Controls.Clear()
                End Sub)
     End Sub
 
@@ -186,19 +190,19 @@ Public Class SidebarTests
 #Region "Slots"
 
     <Fact>
-    Public Sub Slot_KeepsACopyAndAClickPastesItAsTheOverlay()
-        UI.Oeffnen(30, 20, Color.Red)
-        UI.Run(Sub() Main.Slot1ToolStripMenuItem1.PerformClick())
-        UI.Oeffnen(40, 40, Color.Blue)
+    Public Sub Slot_KeepsACopyAndAClickGivesItBack()
+        Dim farbe = Function(x As Integer, y As Integer) Color.FromArgb(x * 8, y * 12, 200)
+        UI.Oeffnen(30, 20, farbe)
         UI.Run(Sub()
-                   Dim slot As PictureBox = Main.Usc_sidebar1.slot1
-                   Assert.Equal(Color.Red.ToArgb(), CType(slot.Image, Bitmap).GetPixel(2, 2).ToArgb())
-                   Main.bildanzeige.Controls.Clear()
-                   UI.Ausloesen(slot, "Click", EventArgs.Empty)
-                   Dim objekt As usc_objecthandler = Main.bildanzeige.Controls.OfType(Of usc_objecthandler)().Single()
-                   Assert.Equal(New Size(30, 20), objekt.Size)
-                   Assert.Equal(Color.Red.ToArgb(), CType(objekt.BackgroundImage, Bitmap).GetPixel(2, 2).ToArgb())
-                   Main.bildanzeige.Controls.Clear()
+                   Main.Slot1ToolStripMenuItem1.PerformClick()
+                   Main.NegativeToolStripMenuItem.PerformClick()
+                   UI.Ausloesen(Main.Usc_sidebar1.slot1, "Click", EventArgs.Empty)
+                   Assert.Empty(Main.bildanzeige.Controls)
+                   For y As Integer = 0 To 19
+                       For x As Integer = 0 To 29
+                           Assert.Equal(farbe(x, y).ToArgb(), Main.bild.GetPixel(x, y).ToArgb())
+                       Next
+                   Next
                End Sub)
     End Sub
 
@@ -222,13 +226,13 @@ Public Class SidebarTests
     End Sub
 
     <Fact>
-    Public Sub Slot_ClickOnAnEmptySlotPastesNothing()
+    Public Sub Slot_ClickOnAnEmptySlotKeepsThePicture()
         UI.Oeffnen(20, 20, Color.Red)
         UI.Run(Sub()
                    Main.Usc_sidebar1.slot4.Image = Nothing
-                   Main.bildanzeige.Controls.Clear()
+                   Dim vorher As Bitmap = Main.bild
                    UI.Ausloesen(Main.Usc_sidebar1.slot4, "Click", EventArgs.Empty)
-                   Assert.Empty(Main.bildanzeige.Controls)
+                   Assert.Same(vorher, Main.bild)
                End Sub)
     End Sub
 

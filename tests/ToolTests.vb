@@ -219,17 +219,15 @@ Public Class ToolTests
     Public Sub Paintbrush_DrawsTheTextureOnEachPress()
         UI.Oeffnen(100, 80, Gelb)
         UI.Run(Sub()
-                   Using rot As New Bitmap(16, 16)
-                       Graphics.FromImage(rot).Clear(Color.Red)
-                       Main.pinseltextur = Icon.FromHandle(rot.GetHicon())
-                   End Using
+                   ' The texture panel's brush, a plain black square.
+                   UI.Ausloesen(Main.Usc_sidebar1.textur1, "Click", EventArgs.Empty)
                    Main.PinselToolStripMenuItem.PerformClick()
                    UI.Maus(Main.bildanzeige, "MouseDown", 30, 30)
                    UI.Maus(Main.bildanzeige, "MouseUp", 30, 30)
                    UI.Maus(Main.bildanzeige, "MouseDown", 70, 50)
                    UI.Maus(Main.bildanzeige, "MouseUp", 70, 50)
-                   Assert.True(Ist(30, 30, Color.Red))
-                   Assert.True(Ist(70, 50, Color.Red))
+                   Assert.True(Ist(30, 30, Color.Black))
+                   Assert.True(Ist(70, 50, Color.Black))
                    Assert.True(Ist(50, 40, Gelb))
                End Sub)
     End Sub
@@ -316,6 +314,8 @@ Public Class ToolTests
         UI.Run(Sub()
                    Main.brightensize = 10
                    Main.brightenfactor = 50
+                   Main.brightenbut1.PerformClick()
+                   Assert.True(Main.brightenbut1.DropDown.Visible)
                    Main.BrightenToolStripMenuItem.PerformClick()
                    For i = 1 To 2
                        UI.Maus(Main.bildanzeige, "MouseDown", 50, 40)
