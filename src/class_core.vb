@@ -136,9 +136,9 @@ Public Class class_core
 
     Public Function ResetTimeCount() As Double
 
-        bis = Environment.TickCount
+        von = Environment.TickCount
 
-        Return bis
+        Return von
 
     End Function
 
@@ -166,6 +166,7 @@ Public Class class_core
                 tmp.DrawImage(bmp, clientrectangle, 0, 0, bmp.Width, bmp.Height,
                   GraphicsUnit.Pixel, ia)
                 tmp.Dispose()
+                ia.Dispose()
             Catch ex As Exception
                 eventhandler.ShowError("Operation not successful!", ex)
             End Try
@@ -187,6 +188,7 @@ Public Class class_core
                 tmp.DrawImage(bmp, clientrectangle, 0, 0, bmp.Width, bmp.Height,
                   GraphicsUnit.Pixel, ia)
                 tmp.Dispose()
+                ia.Dispose()
             Catch ex As Exception
                 eventhandler.ShowError("Operation not successful!", ex)
             End Try
@@ -209,6 +211,7 @@ Public Class class_core
                 tmp.DrawImage(bmp, clientrectangle, 0, 0, bmp.Width, bmp.Height,
                   GraphicsUnit.Pixel, ia)
                 tmp.Dispose()
+                ia.Dispose()
             Catch ex As Exception
                 eventhandler.ShowError("Operation not successful!", ex)
             End Try
@@ -233,7 +236,6 @@ Public Class class_core
                     ia.SetColorMatrix(cm)
                     tmp.DrawImage(bmp, clientrectangle, 0, 0, bmp.Width, bmp.Height,
                   GraphicsUnit.Pixel, ia)
-                    tmp.Dispose()
                 Catch ex As Exception
                     eventhandler.ShowError("Operation not successful!", ex)
                 End Try
@@ -249,7 +251,6 @@ Public Class class_core
                     ia.SetColorMatrix(cm)
                     tmp.DrawImage(bmp, clientrectangle, 0, 0, bmp.Width, bmp.Height,
                   GraphicsUnit.Pixel, ia)
-                    tmp.Dispose()
                 Catch ex As Exception
                     eventhandler.ShowError("Operation not successful!", ex)
                 End Try
@@ -265,11 +266,11 @@ Public Class class_core
                     ia.SetColorMatrix(cm)
                     tmp.DrawImage(bmp, clientrectangle, 0, 0, bmp.Width, bmp.Height,
                   GraphicsUnit.Pixel, ia)
-                    tmp.Dispose()
                 Catch ex As Exception
                     eventhandler.ShowError("Operation not successful!", ex)
                 End Try
             End If
+            tmp.Dispose()
             Return bmp
         End Function
 
@@ -278,9 +279,16 @@ Public Class class_core
 #Region "pixelformat.change"
 
         Public Function PixelFormatChange(ByVal bmp As Bitmap, ByVal pixelformat1 As Imaging.PixelFormat) As Bitmap
-            Dim ergebnis As BitmapData = bmp.LockBits(New Rectangle(0, 0, bmp.Width, bmp.Height), ImageLockMode.ReadWrite, pixelformat1)
+            Dim ergebnis As BitmapData = bmp.LockBits(New Rectangle(0, 0, bmp.Width, bmp.Height), ImageLockMode.ReadOnly, pixelformat1)
+            'die gesperrten Daten liegen im neuen Format vor: in ein neues Bitmap dieses Formats kopieren
+            Dim neu As New Bitmap(bmp.Width, bmp.Height, pixelformat1)
+            Dim neuDat As BitmapData = neu.LockBits(New Rectangle(0, 0, bmp.Width, bmp.Height), ImageLockMode.WriteOnly, pixelformat1)
+            Dim buffer(ergebnis.Stride * bmp.Height - 1) As Byte
+            Runtime.InteropServices.Marshal.Copy(ergebnis.Scan0, buffer, 0, buffer.Length)
+            Runtime.InteropServices.Marshal.Copy(buffer, 0, neuDat.Scan0, buffer.Length)
+            neu.UnlockBits(neuDat)
             bmp.UnlockBits(ergebnis)
-            Return bmp
+            Return neu
         End Function
 
 #End Region
@@ -324,7 +332,7 @@ Public Class class_core
                 B = buffer(i)
                 G = buffer(i + 1)
                 R = buffer(i + 2)
-                GR = CByte((77 * B + 151 * G + 28 * R) / 256)
+                GR = CByte((28 * B + 151 * G + 77 * R) / 256)
                 buffer(i) = GR
                 buffer(i + 1) = GR
                 buffer(i + 2) = GR
@@ -407,18 +415,20 @@ Public Class class_core
                 For runner = 0 To 2
                     'Suche Minimum: alle Werte unter 20 werden als Rauschen ignoriert
                     i = 20
-                    Do While histogramm_vektor(i, runner) = 0
+                    Do While i < 230 AndAlso histogramm_vektor(i, runner) = 0
                         i += 1
                     Loop
                     'Minimum gefunden
                     min = i
                     'Suche Maximum alle Werte über 230 werden als Rauschen ingoriert
                     i = 230
-                    Do While histogramm_vektor(i, runner) = 0
+                    Do While i > min AndAlso histogramm_vektor(i, runner) = 0
                         i -= 1
                     Loop
                     'Maximum gefunden
                     max = i
+                    'nur ein Wert im Bereich (oder keiner): Kanal bleibt, wie er ist
+                    If max = min Then min = 0 : max = 255
                     Faktor = 255 / Convert.ToSingle(max - min)
                     For i = 0 To 255
                         histogramm_vektor(i, runner) = normiere(Convert.ToInt32((i - min) * Faktor))
@@ -1211,17 +1221,13 @@ Public Class class_core
         Public Sub StartUpdate()
             Try
                 Dim requestvorgang As System.Net.WebRequest = System.Net.WebRequest.Create(link)
-                Dim streamrequest As System.Net.WebResponse = requestvorgang.GetResponse()
-                Dim datenstream As System.IO.Stream = streamrequest.GetResponseStream()
-                Dim treibstoff As New BinaryReader(datenstream)
-                Dim fileausgabe As New FileStream(ziel, FileMode.Create)
-
-                For replace As Long = 1 To streamrequest.ContentLength
-                    fileausgabe.WriteByte(treibstoff.ReadByte())
-                Next
-
-                fileausgabe.Flush()
-                fileausgabe.Close()
+                Using streamrequest As System.Net.WebResponse = requestvorgang.GetResponse()
+                    Dim datenstream As System.IO.Stream = streamrequest.GetResponseStream()
+                    Using fileausgabe As New FileStream(ziel, FileMode.Create)
+                        datenstream.CopyTo(fileausgabe)
+                        fileausgabe.Flush()
+                    End Using
+                End Using
 
                 erfolgreich = True
             Catch

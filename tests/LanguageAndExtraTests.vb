@@ -157,8 +157,11 @@ End Class
 
 ' The parts no menu reaches, run as a caller would.
 Public Class UnreachedPartTests
-    <Fact>
-    Public Sub ClassUpdate_DownloadsTheLinkIntoTheFile()
+    ' Also when the server sends no content length.
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub ClassUpdate_DownloadsTheLinkIntoTheFile(ByVal ohneLaenge As Boolean)
         Dim daten As Byte() = {1, 2, 3, 250, 0, 42}
         Dim ziel As String = IO.Path.GetTempFileName()
         UI.Webserver(daten, Sub(adresse)
@@ -166,7 +169,7 @@ Public Class UnreachedPartTests
                                 update.updatethread.Start()
                                 update.updatethread.Join()
                                 Assert.True(update.erfolgreich)
-                            End Sub)
+                            End Sub, ohneLaenge)
         Assert.Equal(daten, IO.File.ReadAllBytes(ziel))
     End Sub
 
@@ -178,6 +181,25 @@ Public Class UnreachedPartTests
         update.updatethread.Join()
         Assert.False(update.erfolgreich)
         Assert.False(IO.File.Exists(ziel))
+    End Sub
+
+    <Fact>
+    Public Sub Grey_WeighsRed77AndBlue28Of256()
+        Dim bild As New Bitmap(2, 1)
+        bild.SetPixel(0, 0, Color.Red)
+        bild.SetPixel(1, 0, Color.Blue)
+        Call New class_core.effecthandler().Grey(bild)
+        Assert.Equal(Color.FromArgb(77, 77, 77).ToArgb(), bild.GetPixel(0, 0).ToArgb())
+        Assert.Equal(Color.FromArgb(28, 28, 28).ToArgb(), bild.GetPixel(1, 0).ToArgb())
+    End Sub
+
+    <Fact>
+    Public Sub PixelFormatChange_GivesThePictureInTheNewFormat()
+        Dim bild As New Bitmap(2, 1)
+        bild.SetPixel(1, 0, Color.FromArgb(200, 100, 50))
+        Dim neu As Bitmap = New class_core.effecthandler().PixelFormatChange(bild, Imaging.PixelFormat.Format24bppRgb)
+        Assert.Equal(Imaging.PixelFormat.Format24bppRgb, neu.PixelFormat)
+        Assert.Equal(Color.FromArgb(200, 100, 50).ToArgb(), neu.GetPixel(1, 0).ToArgb())
     End Sub
 
     <Fact>

@@ -418,6 +418,18 @@ Public Class MainWindowTests
                End Sub)
     End Sub
 
+    ' A picture of one colour has no range to stretch: auto adjust leaves it, and unlocked.
+    <Fact>
+    Public Sub AutoAdjust_LeavesAPictureOfOneColour()
+        UI.Oeffnen(20, 20, Color.FromArgb(100, 10, 240))
+        UI.Run(Sub()
+                   Menue("autoadjustcolorsToolStripMenuItem").PerformClick()
+                   Assert.Equal(Color.FromArgb(100, 10, 240), Main.bild.GetPixel(3, 10))
+                   Menue("NegativeToolStripMenuItem").PerformClick()
+                   Assert.Equal(Color.FromArgb(155, 245, 15), Main.bild.GetPixel(3, 10))
+               End Sub)
+    End Sub
+
     ' A straight gradient has no edges, so sharpen, blur and gauss leave it; beside a white spot they
     ' darken or brighten.
     <Theory>

@@ -125,15 +125,15 @@ Friend Module UI
         Assert.InRange(Math.Abs(CInt(erwartet.R) - ist.R) + Math.Abs(CInt(erwartet.G) - ist.G) + Math.Abs(CInt(erwartet.B) - ist.B), 0, 40)
     End Sub
 
-    ' Serves daten once on 127.0.0.1 while aktion runs with the address.
-    Public Sub Webserver(ByVal daten As Byte(), ByVal aktion As Action(Of String))
+    ' Serves daten once on 127.0.0.1 while aktion runs with the address; ohneLaenge sends them chunked.
+    Public Sub Webserver(ByVal daten As Byte(), ByVal aktion As Action(Of String), Optional ByVal ohneLaenge As Boolean = False)
         Dim port As Integer = New Random().Next(20000, 40000)
         Using server As New Net.HttpListener
             server.Prefixes.Add("http://127.0.0.1:" & port & "/")
             server.Start()
             Dim antwort = Tasks.Task.Run(Sub()
                                              Dim anfrage As Net.HttpListenerContext = server.GetContext()
-                                             anfrage.Response.ContentLength64 = daten.Length
+                                             If ohneLaenge Then anfrage.Response.SendChunked = True Else anfrage.Response.ContentLength64 = daten.Length
                                              anfrage.Response.OutputStream.Write(daten, 0, daten.Length)
                                              anfrage.Response.Close()
                                          End Sub)
