@@ -57,6 +57,8 @@ Public Class form_gifhandler
         Dim b As New Bitmap(grafik)
         Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(b)
         g.DrawImage(b, 0, 0, grafik.Width, grafik.Height)
+        g.Dispose()
+        If picbox1.BackgroundImage IsNot Nothing Then picbox1.BackgroundImage.Dispose()
         picbox1.BackgroundImage = b
     End Sub
 
@@ -74,17 +76,15 @@ Public Class form_gifhandler
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         With savedlg1
-            .ShowDialog()
-            If Not .FileName = "" Then
-                ' The format follows the extension. EndsWith is case-sensitive, so a name ending
-                ' in ".PNG" writes no file.
-                If .FileName.EndsWith(".bmp") Then
+            If .ShowDialog() = DialogResult.OK Then
+                ' The format follows the extension, in upper or lower case.
+                If .FileName.ToLower.EndsWith(".bmp") Then
                     picbox1.BackgroundImage.Save(.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-                ElseIf .FileName.EndsWith(".jpg") Then
+                ElseIf .FileName.ToLower.EndsWith(".jpg") Then
                     picbox1.BackgroundImage.Save(.FileName, System.Drawing.Imaging.ImageFormat.Jpeg)
-                ElseIf .FileName.EndsWith(".gif") Then
+                ElseIf .FileName.ToLower.EndsWith(".gif") Then
                     picbox1.BackgroundImage.Save(.FileName, System.Drawing.Imaging.ImageFormat.Gif)
-                ElseIf .FileName.EndsWith(".png") Then
+                ElseIf .FileName.ToLower.EndsWith(".png") Then
                     picbox1.BackgroundImage.Save(.FileName, System.Drawing.Imaging.ImageFormat.Png)
                 End If
             End If

@@ -11,15 +11,17 @@ Public Class form_resize
         Me.Close()
     End Sub
     Private Sub form_size_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        ' Width over 1920, height over 1080 or resolution over 600 dpi makes a Value assignment
-        ' throw; the empty Catch then skips all later fields.
+        ' A picture larger than a field's maximum raises that maximum, so every field shows it.
         Try
-            Dim b1 As Bitmap = CType(form_mainform.bild.Clone, Bitmap)
+            Dim b1 As Bitmap = form_mainform.bild
             breitelbl.Text = b1.Width.ToString
+            widthvalue1.Maximum = Math.Max(widthvalue1.Maximum, b1.Width)
             widthvalue1.Value = b1.Width
             hoehelbl.Text = b1.Height.ToString
+            heightvalue1.Maximum = Math.Max(heightvalue1.Maximum, b1.Height)
             heightvalue1.Value = b1.Height
             aufllbl.Text = b1.HorizontalResolution.ToString
+            resolutionvalue.Maximum = Math.Max(resolutionvalue.Maximum, CDec(b1.HorizontalResolution))
             resolutionvalue.Value = CDec(b1.HorizontalResolution)
         Catch : End Try
 

@@ -93,6 +93,11 @@ Public Class DialogTests
                    Assert.Equal(New Size(20, 10), Main.bild.Size)
                    Assert.Equal(72.0F, Main.bild.HorizontalResolution)
                    Assert.True(f.IsDisposed)
+                   ' A picture larger than the fields' first maximum shows its size in every field.
+                   Main.openimage(UI.Bilddatei(2000, 1200, Color.Red), True)
+                   Main.ResizeToolStripMenuItem.PerformClick()
+                   Assert.Equal(1200D, Forms.form_resize.heightvalue1.Value)
+                   Forms.form_resize.Close()
                End Sub)
     End Sub
 

@@ -43,7 +43,30 @@ Public Class MainWindowTests
         UI.Run(Sub() Main.BeendenToolStripMenuItem.PerformClick())
         Dim frage As form_speichern = UI.Offen(Of form_speichern)().Single()
         Assert.False(UI.Run(Function() fenster.IsDisposed))
+        ' Yes, then Cancel in the file dialog, keeps both windows open.
+        UI.Run(Sub()
+                   UI.ImDialog(Sub(d) CType(d.CancelButton, Button).PerformClick())
+                   frage.Button2.PerformClick()
+               End Sub)
+        Assert.False(UI.Run(Function() fenster.IsDisposed Or frage.IsDisposed))
         UI.Run(Sub() frage.Button1.PerformClick())
+        Assert.True(UI.Run(Function() fenster.IsDisposed))
+    End Sub
+
+    <Fact>
+    Public Sub Exit_YesSavesUnderTheChosenNameInAnyCase()
+        UI.Oeffnen(20, 20, Color.Red)
+        Dim fenster As form_mainform = UI.Run(Function() Main)
+        UI.Run(Sub() Main.BeendenToolStripMenuItem.PerformClick())
+        Dim frage As form_speichern = UI.Offen(Of form_speichern)().Single()
+        Dim ziel As String = UI.Temppfad(".PNG")
+        UI.Run(Sub()
+                   UI.Dateidialog(ziel)
+                   frage.Button2.PerformClick()
+               End Sub)
+        Using gespeichert As New Bitmap(ziel)
+            UI.Aehnlich(Color.Red, gespeichert.GetPixel(5, 5))
+        End Using
         Assert.True(UI.Run(Function() fenster.IsDisposed))
     End Sub
 
@@ -119,6 +142,15 @@ Public Class MainWindowTests
         UI.Run(Sub()
                    Assert.Equal(3, wahl.framecombo1.Items.Count)
                    wahl.framecombo1.SelectedIndex = 2
+                   ' Export writes the frame under an upper-case ending; a cancelled export writes nothing.
+                   Dim ziel As String = UI.Temppfad(".PNG")
+                   UI.Dateidialog(ziel)
+                   wahl.Button3.PerformClick()
+                   Assert.True(IO.File.Exists(ziel))
+                   IO.File.Delete(ziel)
+                   UI.ImDialog(Sub(d) CType(d.CancelButton, Button).PerformClick())
+                   wahl.Button3.PerformClick()
+                   Assert.False(IO.File.Exists(ziel))
                    wahl.Button1.PerformClick()
                    UI.Aehnlich(Color.Blue, Main.bild.GetPixel(4, 4))
                End Sub)
