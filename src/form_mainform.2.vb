@@ -57,6 +57,7 @@ Partial Public Class form_mainform
                 p += 1
             Next
 
+            If linealbox1.Image IsNot Nothing Then linealbox1.Image.Dispose()
             linealbox1.Image = line1
 
             ' Reset the counter so the vertical ruler puts its long ticks at 25, 50, … px as well.
@@ -71,7 +72,10 @@ Partial Public Class form_mainform
                 End If
                 p += 1
             Next
+            If linealbox2.Image IsNot Nothing Then linealbox2.Image.Dispose()
             linealbox2.Image = line2
+            grafik1.Dispose()
+            grafik2.Dispose()
         Catch
 
         End Try
@@ -144,6 +148,7 @@ Partial Public Class form_mainform
         ' The field, the picture box and the sidebar preview all hold the same Bitmap. Drawing
         ' through grafik therefore changes all three.
         bild = bildauswahl 'Die globale Variable setzen
+        If grafik IsNot Nothing Then grafik.Dispose()
         grafik = Graphics.FromImage(bild)
         bildanzeige.Image = bildauswahl 'Die Box updaten
 
@@ -373,9 +378,8 @@ Partial Public Class form_mainform
         ' If loading fails, the error is shown and this 1x1 bitmap is returned, never Nothing.
         Dim image1 As New Bitmap(1, 1)
 
-        ' The extension check is case-sensitive. "x.TGA", "x.PSD" and "x.XML" go to the GDI+
-        ' branch.
-        If Not Dateipfad1.EndsWith(".tga") And Not Dateipfad1.EndsWith(".psd") And Not Dateipfad1.EndsWith(".xml") Then
+        ' The extension check ignores case, so "x.TGA", "x.PSD" and "x.XML" go to their own loaders.
+        If Not Dateipfad1.ToLower.EndsWith(".tga") And Not Dateipfad1.ToLower.EndsWith(".psd") And Not Dateipfad1.ToLower.EndsWith(".xml") Then
             'Eine normale Pic (png etc.)
             Try
                 ' GDI+ keeps the file locked while the loaded image is alive.
@@ -383,14 +387,14 @@ Partial Public Class form_mainform
             Catch ex As Exception
                 eventhandler.ShowError("Could not open File!", ex)
             End Try
-        ElseIf Dateipfad1.EndsWith(".tga") Then
+        ElseIf Dateipfad1.ToLower.EndsWith(".tga") Then
             'TGA
             Try
                 image1 = ImageCodecTGA.TargaImage.LoadTargaImage(Dateipfad1) 'TGA laden
             Catch ex As Exception
                 eventhandler.ShowError("Could not open File!", ex)
             End Try
-        ElseIf Dateipfad1.EndsWith(".psd") Then
+        ElseIf Dateipfad1.ToLower.EndsWith(".psd") Then
             Try
                 'PSD
                 Dim psd_image As ImageCodecPSD.CPSD = New ImageCodecPSD.CPSD
@@ -402,7 +406,7 @@ Partial Public Class form_mainform
             Catch ex As Exception
                 eventhandler.ShowError("Could not open File!", ex)
             End Try
-        ElseIf Dateipfad1.EndsWith(".xml") Then
+        ElseIf Dateipfad1.ToLower.EndsWith(".xml") Then
             Try
                 'XML
                 Dim xmlreader As New class_xmlreader
@@ -501,18 +505,18 @@ Partial Public Class form_mainform
     End Sub
 
     Private Sub ByteArrayToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ByteArrayToolStripMenuItem.Click
-        ' Any error from the dialog or the writer is swallowed and no message is shown.
+        ' A cancelled dialog writes nothing; an error from the writer is shown.
         Try
             Dim savedialog1 As New SaveFileDialog
             With savedialog1
                 .Filter = "Byte-Array (*.xml)|*.xml"
-                .ShowDialog()
+                If .ShowDialog() <> DialogResult.OK Then Exit Sub
 
                 Dim xmlwriter As New class_xmlwriter
                 xmlwriter.WriteXML(.FileName, bild)
             End With
-        Catch
-
+        Catch ex As Exception
+            eventhandler.ShowError(core.errortext, ex)
         End Try
     End Sub
 

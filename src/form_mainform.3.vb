@@ -14,11 +14,9 @@ Partial Public Class form_mainform
             ' name whose ending matches none of the listed suffixes writes no file.
             Try
                 With bildspeichern1 'Speichern-Dialog erscheinen lassen:
-                    .ShowDialog()
-
-                    ' An empty FileName means no file name was chosen, and then nothing is
-                    ' written.
-                    If .FileName <> "" Then
+                    ' A cancelled dialog or an empty FileName means no file name was chosen, and
+                    ' then nothing is written.
+                    If .ShowDialog() = DialogResult.OK And .FileName <> "" Then
                         If .FileName.EndsWith(".bmp") Then 'Speichern als Bitmap
                             bild.Save(.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
                         ElseIf .FileName.EndsWith(".jpg") Or .FileName.EndsWith(".jpeg") Then 'Speichern als JPG-Bild
@@ -91,8 +89,7 @@ Partial Public Class form_mainform
             With bildspeichern1 'Speichern-Dialog erscheinen lassen:
                 ' The dialog is preset with "Picture1" as the suggested file name.
                 .FileName = "Picture1"
-                .ShowDialog()
-                If .FileName <> "" Then
+                If .ShowDialog() = DialogResult.OK And .FileName <> "" Then
                     If .FileName.EndsWith(".bmp") Then 'Speichern als Bitmap
                         speicherbild.Save(.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
                     ElseIf .FileName.EndsWith(".jpg") Or .FileName.EndsWith(".jpeg") Then 'Speichern als JPG-Bild
@@ -109,6 +106,8 @@ Partial Public Class form_mainform
                         speicherbild.Save(.FileName, System.Drawing.Imaging.ImageFormat.Tiff)
                     ElseIf .FileName.EndsWith(".exif") Then 'Speichern als Exif
                         speicherbild.Save(.FileName, System.Drawing.Imaging.ImageFormat.Exif)
+                    ElseIf .FileName.EndsWith(".ico") Then 'Speichern als Ico(Icon)
+                        speicherbild.Save(.FileName, System.Drawing.Imaging.ImageFormat.Icon)
                     End If
                     speicherpfad = .FileName 'Speicherpfad festhalten
                 End If
@@ -133,6 +132,7 @@ Partial Public Class form_mainform
         bild = New Bitmap(10, 10)
         ' grafik has to be bound to the new bitmap before Clear, otherwise the white fill would go
         ' to the old image.
+        If grafik IsNot Nothing Then grafik.Dispose()
         grafik = System.Drawing.Graphics.FromImage(bild) 'Grafik-Feld mit Bild verbinden
         grafik.Clear(Color.White) 'Gesamtes Bild füllen
         bildsize = bild.Size 'Bildsize feststellen
@@ -598,9 +598,9 @@ Partial Public Class form_mainform
     Private Sub customzoombox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles customzoombox1.KeyDown
         If e.KeyCode = Keys.Enter Then
             Dim zoomanzahl As Integer = 0
-            ' Convert.ToInt32 accepts whole numbers only. Values from 1 to 500 percent are
-            ' applied, and any other number is ignored without a message.
-            zoomanzahl = Convert.ToInt32(customzoombox1.Text)
+            ' Integer.TryParse accepts whole numbers only and leaves 0 for other text. Values from
+            ' 1 to 500 percent are applied, and anything else is ignored without a message.
+            Integer.TryParse(customzoombox1.Text, zoomanzahl)
             If zoomanzahl <= 500 And zoomanzahl > 0 Then
                 Try
                     ' The percentage is applied to the current bild and the result replaces it, so

@@ -20,6 +20,7 @@ Partial Public Class form_mainform
             ElseIf zeichn = True Then
                 ' Colour and width are read from the sidebar on every move, so a change takes
                 ' effect mid-stroke.
+                If p IsNot Nothing Then p.Dispose()
                 p = New Pen(Usc_sidebar1.colorpic1.BackColor, Usc_sidebar1.we_gr1.Value)
                 grafik.DrawLine(p, startpunkt.X, startpunkt.Y, e.X, e.Y)
                 ' Each move draws from the last point to the current one, so a stroke is a chain
@@ -70,7 +71,11 @@ Partial Public Class form_mainform
                 ' Copies the square 1:1 into vor_bit; any part outside the image stays
                 ' transparent.
                 lupegrafik.DrawImage(temp_bit, 0, 0, quadrat1, GraphicsUnit.Pixel)
+                lupegrafik.Dispose()
+                temp_bit.Dispose()
 
+                ' The square of the previous move is released; the picture itself stays.
+                If Usc_sidebar1.vorschaupic.Image IsNot bild Then Usc_sidebar1.vorschaupic.Image.Dispose()
                 Usc_sidebar1.vorschaupic.Image = vor_bit
                 Usc_sidebar1.vorschaupic.Refresh()
 
@@ -78,12 +83,12 @@ Partial Public Class form_mainform
                 ' repaint and is never stored or printed.
                 Dim lupenkreis As System.Drawing.Graphics = bildanzeige.CreateGraphics()
                 lupenkreis.DrawRectangle(Pens.White, quadrat1)
+                lupenkreis.Dispose()
 
             End If
 
             If pimpetteakt = True Then
                 Try
-                    Dim g As System.Drawing.Graphics = bildanzeige.CreateGraphics()
                     ' The swatch sits 20 pixels right of and below the cursor so it does not cover
                     ' the pixel being read. The RGB text goes above it at cursor height.
                     Dim quadrat As New Rectangle(e.X + 20, e.Y + 20, 24, 24)
@@ -96,10 +101,15 @@ Partial Public Class form_mainform
                     ro = Convert.ToInt32(mauscolor.R)
                     gr = Convert.ToInt32(mauscolor.G)
                     bl = Convert.ToInt32(mauscolor.B)
+                    Dim g As System.Drawing.Graphics = bildanzeige.CreateGraphics()
                     g.DrawString("RGB: " & ro & ", " & gr & ", " & bl, f, Brushes.White, e.X + 20, e.Y)
 
-                    g.DrawRectangle(New Pen(mauscolor), quadrat)
-                    g.FillRectangle(New SolidBrush(mauscolor), quadrat2)
+                    Dim stift As New Pen(mauscolor), pinsel As New SolidBrush(mauscolor)
+                    g.DrawRectangle(stift, quadrat)
+                    g.FillRectangle(pinsel, quadrat2)
+                    stift.Dispose()
+                    pinsel.Dispose()
+                    g.Dispose()
 
                 Catch
                 End Try
@@ -118,9 +128,12 @@ Partial Public Class form_mainform
             Dim p As New Pen(Color.Black, 1)
             glineal1.DrawLine(p, e.X, 0, e.X, linealbox1.Height)
             glineal2.DrawLine(p, 0, e.Y, linealbox2.Width, e.Y)
+            p.Dispose()
         Catch
             'Lineal Fehler
         End Try
+        glineal1.Dispose()
+        glineal2.Dispose()
 
         'BarpenteilKoordinaten
         mauskoolbl.Text = "X: " & e.X.ToString & " | Y:" & e.Y.ToString

@@ -1,5 +1,6 @@
 Public Class usc_objecthandler
     Dim markimage As Bitmap
+    Dim originalimage As Bitmap
     Dim startlocation As Point
     Dim startdraglocation As Point
     Dim cursorx As Integer
@@ -10,6 +11,7 @@ Public Class usc_objecthandler
     ''' </summary>
     Public Sub New(ByVal image As Bitmap)
         markimage = image
+        originalimage = image
         InitializeComponent()
     End Sub
 
@@ -23,6 +25,7 @@ Public Class usc_objecthandler
         If e.KeyCode = Keys.Escape Then
             ' This clears every control of the picture area, not only this overlay.
             My.Forms.form_mainform.bildanzeige.Controls.Clear()
+            Me.Dispose()
         End If
     End Sub
 
@@ -59,9 +62,12 @@ Public Class usc_objecthandler
             Exit Sub
         End If
         Me.Size = New Size(sizex, sizey)
-        ' Each resize resamples the current bitmap, not the one passed to New.
-        markimage = New Bitmap(markimage, sizex, sizey)
+        ' Each resize resamples the bitmap passed to New, so shrinking and enlarging again keeps
+        ' its detail; the previous resampled one is released.
+        Dim altesbild As Bitmap = markimage
+        markimage = New Bitmap(originalimage, sizex, sizey)
         Me.BackgroundImage = markimage
+        If altesbild IsNot originalimage Then altesbild.Dispose()
     End Sub
 
     Private Sub cornerbutton_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cornerbottom.MouseDown, cornerleft.MouseDown, cornerright.MouseDown, cornerbottomleft.MouseDown, cornerbottomright.MouseDown, cornertop.MouseDown, cornertopleft.MouseDown, cornertopright.MouseDown

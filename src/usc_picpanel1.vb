@@ -11,6 +11,8 @@ Public Class usc_picpanel1
         Dim y_gr As System.Drawing.Graphics = PictureBox2.CreateGraphics
         x_gr.DrawLine(Pens.Blue, e.X, 0, e.X, PictureBox1.Height)
         y_gr.DrawLine(Pens.Blue, 0, e.Y, PictureBox2.Width, e.Y)
+        x_gr.Dispose()
+        y_gr.Dispose()
     End Sub
 
     ''' <summary>
@@ -34,7 +36,9 @@ Public Class usc_picpanel1
             End If
             lineBreak = lineBreak + 1
         Next
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = uebergabe_x
+        lineBreak = 0
         For i As Integer = 0 To PictureBox2.Height Step 5
             If lineBreak <> 5 Then
                 y_gr.DrawLine(Pens.Black, 8, i, PictureBox2.Height, i)
@@ -44,7 +48,10 @@ Public Class usc_picpanel1
             End If
             lineBreak = lineBreak + 1
         Next
+        If PictureBox2.Image IsNot Nothing Then PictureBox2.Image.Dispose()
         PictureBox2.Image = uebergabe_y
+        x_gr.Dispose()
+        y_gr.Dispose()
     End Sub
     
     Private Sub UserControl1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

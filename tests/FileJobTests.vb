@@ -181,6 +181,16 @@ Public Class FileJobTests
         Assert.Equal(New Size(3, 2), bild.Size)
         Assert.Equal(Color.Blue.ToArgb(), bild.GetPixel(2, 0).ToArgb())
         Assert.Equal(Color.Red.ToArgb(), bild.GetPixel(2, 1).ToArgb())
+        ' Paste From reads the file with its ending in capitals too.
+        Dim gross As String = Path.ChangeExtension(pfad, ".TGA")
+        File.Copy(pfad, gross)
+        UI.Run(Sub()
+                   UI.Dateidialog(gross)
+                   Main.PasteToolStripMenuItem.PerformClick()
+                   Dim overlay As usc_objecthandler = Main.bildanzeige.Controls.OfType(Of usc_objecthandler)().Single()
+                   Assert.Equal(New Size(3, 2), overlay.BackgroundImage.Size)
+                   UI.Ausloesen(overlay, "KeyDown", New KeyEventArgs(Keys.Escape))
+               End Sub)
         Assert.Equal(0, UI.Fehlerdialoge())
     End Sub
 

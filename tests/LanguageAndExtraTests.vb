@@ -222,9 +222,15 @@ Public Class UnreachedPartTests
                    Assert.Equal(Color.Black.ToArgb(), lineal.GetPixel(25, 4).ToArgb())
                    Assert.Equal(0, lineal.GetPixel(5, 4).A)
                    Assert.Equal(Color.Black.ToArgb(), lineal.GetPixel(5, 10).ToArgb())
+                   ' The vertical ruler has its long ticks at 25, 50, 75 too, whatever the width.
+                   Dim senkrecht As Bitmap = panel.PictureBox2.Image
+                   Assert.Equal(Color.Black.ToArgb(), senkrecht.GetPixel(4, 25).ToArgb())
+                   Assert.Equal(0, senkrecht.GetPixel(4, 0).A)
+                   Assert.Equal(0, senkrecht.GetPixel(4, 10).A)
+                   Dim breite As Integer = lineal.Width
                    panel.Width += 100
                    Assert.Equal(panel.PictureBox1.Width, panel.PictureBox1.Image.Width)
-                   Assert.True(panel.PictureBox1.Image.Width > lineal.Width)
+                   Assert.True(panel.PictureBox1.Image.Width > breite)
                    UI.Maus(panel.Panel1, "MouseMove", 30, 40)
                    fenster.Close()
                End Sub)

@@ -185,6 +185,15 @@ Public Class MainWindowTests
                 Assert.Equal(New Size(14, 12), gespeichert.Size)
             End Using
         Next
+        ' A cancelled Save As keeps the last name, so Save writes there again.
+        Dim letzte As String = UI.Run(Function() Main.bildspeichern1.FileName)
+        IO.File.Delete(letzte)
+        UI.Run(Sub()
+                   UI.ImDialog(Sub(dialog) CType(dialog.CancelButton, Button).PerformClick())
+                   Main.SpeichernAlsToolStripMenuItem.PerformClick()
+                   Main.SpeichernToolStripMenuItem.PerformClick()
+               End Sub)
+        Assert.True(IO.File.Exists(letzte))
     End Sub
 
     <Fact>
@@ -564,13 +573,15 @@ Public Class MainWindowTests
                End Sub)
     End Sub
 
-    ' Typed percentages from 1 to 500 are taken; others leave the picture.
+    ' Typed percentages from 1 to 500 are taken; other numbers and text leave the picture.
     <Theory>
     <InlineData("300", 120)>
     <InlineData("1", 1)>
     <InlineData("500", 200)>
     <InlineData("0", 40)>
     <InlineData("501", 40)>
+    <InlineData("abc", 40)>
+    <InlineData("", 40)>
     Public Sub TypedZoom_TakesPercentagesFrom1To500(ByVal eingabe As String, ByVal breite As Integer)
         UI.Oeffnen(40, 40, Color.Red)
         UI.Run(Sub()

@@ -275,6 +275,9 @@ Public Class ToolTests
                    Assert.Equal(New Size(20, 20), lupe.Size)
                    Assert.Equal(Color.Red.ToArgb(), lupe.GetPixel(10, 10).ToArgb())
                    Assert.Equal(Gelb.ToArgb(), lupe.GetPixel(3, 3).ToArgb())
+                   ' The next move releases the square of this one.
+                   UI.Maus(Main.bildanzeige, "MouseMove", 51, 40, MouseButtons.None)
+                   Assert.Throws(Of ArgumentException)(Function() lupe.Width)
                End Sub)
     End Sub
 
