@@ -74,8 +74,10 @@ Partial Public Class form_mainform
                 lupegrafik.Dispose()
                 temp_bit.Dispose()
 
-                ' The square of the previous move is released; the picture itself stays.
-                If Usc_sidebar1.vorschaupic.Image IsNot bild Then Usc_sidebar1.vorschaupic.Image.Dispose()
+                ' The square of the previous move is released.
+                Static lupenbild As Bitmap
+                If lupenbild IsNot Nothing Then lupenbild.Dispose()
+                lupenbild = vor_bit
                 Usc_sidebar1.vorschaupic.Image = vor_bit
                 Usc_sidebar1.vorschaupic.Refresh()
 
