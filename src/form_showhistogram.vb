@@ -28,7 +28,7 @@ Public Class form_showhistogram
 
     ''' <summary>
     ''' The correction is applied to the bitmap passed in, and a separate copy of it is kept in
-    ''' _PicBackup.
+    ''' _PicBackup, from which each correction starts.
     ''' </summary>
     Public Sub ShowHist(ByRef b As Bitmap)
         h = clsGrafics.GetHistogram(b)
@@ -75,8 +75,8 @@ Public Class form_showhistogram
                     ElseIf Value < 0 Then
                         Value = 0
                     End If
-                    ' A low value above the high value is set one level below it.
-                    If Value > hc.HighValue Then
+                    ' A low value at or above the high value is set one level below it.
+                    If Value >= hc.HighValue Then
                         Value = hc.HighValue - 1
                     End If
                     hc.LowValue = CByte(Value)
@@ -88,8 +88,8 @@ Public Class form_showhistogram
                     ElseIf Value < 0 Then
                         Value = 0
                     End If
-                    ' A high value below the low value is set one level above it.
-                    If Value < hc.LowValue Then
+                    ' A high value at or below the low value is set one level above it.
+                    If Value <= hc.LowValue Then
                         Value = hc.LowValue + 1
                     End If
                     hc.HighValue = CByte(Value)
@@ -102,9 +102,14 @@ Public Class form_showhistogram
 
     Private Sub frmShowHist_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseUp
         ' The release position is handled like a last move before the correction is applied to the
-        ' picture.
+        ' picture. The picture is first set back to the backup, so a second drag does not add to
+        ' the first.
         frmShowHist_MouseMove(sender, e)
         If hc.HighValue <> 0 OrElse hc.LowValue <> 0 Then
+            Using g As Graphics = Graphics.FromImage(_picOrig)
+                g.CompositingMode = CompositingMode.SourceCopy
+                g.DrawImage(_PicBackup, 0, 0, _picOrig.Width, _picOrig.Height)
+            End Using
             Call clsGrafics.EditHist(_picOrig, hc)
         End If
     End Sub
@@ -146,6 +151,11 @@ Public Class form_showhistogram
             g.DrawLine(PenB, x, 0, x, -h.HistBlue(x))
             g.DrawLine(PenGr, x, 0, x, -h.HistGrey(x))
         Next
+        PenR.Dispose()
+        PenG.Dispose()
+        PenB.Dispose()
+        PenGr.Dispose()
+        pen.Dispose()
 
     End Sub
 

@@ -62,7 +62,12 @@ Public Class usc_histogram
         h = clsGrafics.GetHistogram(b)
         ' Keeps the caller's bitmap, which is handed to the correction on mouse up.
         _picOrig = b
+        If _PicBackup IsNot Nothing Then _PicBackup.Dispose()
         _PicBackup = New Bitmap(b)
+        ' A new picture starts with the full range, which leaves it unchanged until a level is
+        ' dragged.
+        hc.LowValue = 0
+        hc.HighValue = 255
         ' Painting waits for this, since h holds no histogram before.
         aktualisieren = True
         Me.Show()
@@ -101,8 +106,8 @@ Public Class usc_histogram
                         ' e.g. a width of 512 gives 2, so a drag of 20 pixels moves 10 levels.
                         t = StartHC.LowValue + CInt(dif / bildbreit)
                         If t > 255 Then t = 255 Else If t < 0 Then t = 0
-                        ' Keeps the low value from passing the high value.
-                        If t > hc.HighValue Then t = hc.HighValue - 1
+                        ' Keeps the low value below the high value.
+                        If t >= hc.HighValue Then t = hc.HighValue - 1
                         hc.LowValue = t
                         Me.Invalidate()
                     Else
@@ -110,7 +115,7 @@ Public Class usc_histogram
                         t = StartHC.HighValue + CInt(dif / bildbreit)
                         If t > 255 Then t = 255 Else If t < 0 Then t = 0
                         ' Keeps the high value above the low value.
-                        If t < hc.LowValue Then t = hc.LowValue + 1
+                        If t <= hc.LowValue Then t = hc.LowValue + 1
                         hc.HighValue = t
                         Me.Invalidate()
                     End If
@@ -123,7 +128,13 @@ Public Class usc_histogram
     Private Sub frmShowHist_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseUp
         ' Takes in the release position before the correction is run on the image.
         frmShowHist_MouseMove(sender, e)
-        If hc.HighValue <> 0 Or hc.LowValue <> 0 Then
+        ' Only the left button while editing, once a histogram is shown. The image is first set
+        ' back to the backup, so a second drag does not add to the first.
+        If e.Button = Windows.Forms.MouseButtons.Left And histedit And aktualisieren Then
+            Using g As Graphics = Graphics.FromImage(_picOrig)
+                g.CompositingMode = Drawing2D.CompositingMode.SourceCopy
+                g.DrawImage(_PicBackup, 0, 0, _picOrig.Width, _picOrig.Height)
+            End Using
             clsGrafics.EditHist(_picOrig, hc)
         End If
     End Sub
@@ -163,6 +174,11 @@ Public Class usc_histogram
                     If blueakt = True Then ZeichenFlaeche.DrawLine(bluepen, i, 0, i, -h.HistBlue(i))
                     If alphaakt = True Then ZeichenFlaeche.DrawLine(greypen, i, 0, i, -h.HistGrey(i))
                 Next
+                redpen.Dispose()
+                greenpen.Dispose()
+                bluepen.Dispose()
+                greypen.Dispose()
+                blackxorpen.Dispose()
             Catch ex As Exception
             End Try
         End If

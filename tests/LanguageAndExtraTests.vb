@@ -211,6 +211,33 @@ Public Class UnreachedPartTests
     End Sub
 
     <Fact>
+    Public Sub ShowHist_LevelsDraggedOnTheWindowStayApartAndStartFromThePicture()
+        Dim bild As New Bitmap(1, 1)
+        bild.SetPixel(0, 0, Color.FromArgb(100, 100, 100))
+        UI.Run(Sub()
+                   Dim hist As New form_showhistogram
+                   hist.ShowHist(bild)
+                   ' Past either end; the lower half drags the low level, the upper half the high level.
+                   Dim weit As Integer = hist.ClientSize.Width * 2, unten As Integer = hist.ClientSize.Height - 1
+                   Dim ziehen = Sub(y As Integer, bis As Integer)
+                                    UI.Maus(hist, "MouseDown", 0, y)
+                                    UI.Maus(hist, "MouseUp", bis, y)
+                                End Sub
+                   ' The low level to the right end, then the high level to the left end: they stay one apart.
+                   ziehen(unten, weit)
+                   ziehen(1, -weit)
+                   Assert.Equal(Color.Black.ToArgb(), bild.GetPixel(0, 0).ToArgb())
+                   ' The low level back to the left end gives the picture back as it was.
+                   ziehen(unten, -weit)
+                   Assert.Equal(Color.FromArgb(100, 100, 100).ToArgb(), bild.GetPixel(0, 0).ToArgb())
+                   ziehen(1, -weit)
+                   ziehen(unten, weit)
+                   Assert.Equal(Color.White.ToArgb(), bild.GetPixel(0, 0).ToArgb())
+                   hist.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PicPanel_DrawsRulersAndRedrawsThemAfterResize()
         UI.Run(Sub()
                    Dim fenster As New Form

@@ -67,6 +67,21 @@ Public Class SidebarTests
                    UI.Maus(histogramm, "MouseDown", breite - 1, 10)
                    UI.Maus(histogramm, "MouseUp", breite \ 2, 10)
                    Assert.InRange(CInt(Main.bild.GetPixel(5, 5).R), 190, 210)
+                   ' A second drag, back past the right end, starts again from the picture as it was.
+                   UI.Maus(histogramm, "MouseDown", breite \ 2, 10)
+                   UI.Maus(histogramm, "MouseUp", breite * 2, 10)
+                   Assert.Equal(Grau(100).ToArgb(), Main.bild.GetPixel(5, 5).ToArgb())
+                   ' Past the left end the high value stays one above the low value of 0.
+                   UI.Maus(histogramm, "MouseDown", breite \ 2, 10)
+                   UI.Maus(histogramm, "MouseUp", -breite, 10)
+                   Assert.Equal(Color.White.ToArgb(), Main.bild.GetPixel(5, 5).ToArgb())
+                   ' A release on a histogram that shows no picture yet does nothing.
+                   Using fenster As New Form
+                       Dim leer As New usc_histogram
+                       fenster.Controls.Add(leer)
+                       fenster.Show()
+                       UI.Maus(leer, "MouseUp", 5, 5)
+                   End Using
                End Sub)
     End Sub
 
