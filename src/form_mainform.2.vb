@@ -423,7 +423,7 @@ Partial Public Class form_mainform
     ''' one frame offers its frames (form_gifhandler), any other picture is shown at once.
     ''' </summary>
     Public Sub openimage(ByVal pfad As String, ByVal neu As Boolean)
-        If pfad.EndsWith(".exe") Or pfad.EndsWith(".dll") Or pfad.EndsWith(".ocx") Then
+        If pfad.ToLower.EndsWith(".exe") Or pfad.ToLower.EndsWith(".dll") Or pfad.ToLower.EndsWith(".ocx") Then
             Try
                 Dim entpacker As New class_IconEntpacker
                 Dim iconwahl As New form_iconselect(entpacker.Extract(pfad, IconSize.Small), entpacker.Extract(pfad, IconSize.Large), pfad)
@@ -435,7 +435,7 @@ Partial Public Class form_mainform
             Exit Sub
         End If
         Dim geladen As Bitmap = New class_getimage().GetImage(pfad)
-        If pfad.EndsWith(".gif") AndAlso geladen.GetFrameCount(New Imaging.FrameDimension(geladen.FrameDimensionsList(0))) > 1 Then
+        If pfad.ToLower.EndsWith(".gif") AndAlso geladen.GetFrameCount(New Imaging.FrameDimension(geladen.FrameDimensionsList(0))) > 1 Then
             Dim gifwahl As New form_gifhandler(geladen, pfad)
             gifwahl.Show()
         Else

@@ -10,30 +10,30 @@ Partial Public Class form_mainform
     Private Sub SpeichernToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SpeichernToolStripMenuItem.Click
         'Zugriffsfunktion: Datei --> Speichern
         If speicherpfad = "" Then 'Falls die Datei noch nicht gespeichert wurde
-            ' The image format is chosen from the file name's ending, matched case-sensitively. A
+            ' The image format is chosen from the file name's ending, in upper or lower case. A
             ' name whose ending matches none of the listed suffixes writes no file.
             Try
                 With bildspeichern1 'Speichern-Dialog erscheinen lassen:
                     ' A cancelled dialog or an empty FileName means no file name was chosen, and
                     ' then nothing is written.
                     If .ShowDialog() = DialogResult.OK And .FileName <> "" Then
-                        If .FileName.EndsWith(".bmp") Then 'Speichern als Bitmap
+                        If .FileName.ToLower.EndsWith(".bmp") Then 'Speichern als Bitmap
                             bild.Save(.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-                        ElseIf .FileName.EndsWith(".jpg") Or .FileName.EndsWith(".jpeg") Then 'Speichern als JPG-Bild
+                        ElseIf .FileName.ToLower.EndsWith(".jpg") Or .FileName.ToLower.EndsWith(".jpeg") Then 'Speichern als JPG-Bild
                             bild.Save(.FileName, System.Drawing.Imaging.ImageFormat.Jpeg)
-                        ElseIf .FileName.EndsWith(".png") Then 'Speichern als Png-Grafik
+                        ElseIf .FileName.ToLower.EndsWith(".png") Then 'Speichern als Png-Grafik
                             bild.Save(.FileName, System.Drawing.Imaging.ImageFormat.Png)
-                        ElseIf .FileName.EndsWith(".gif") Then 'Speichern als Gif
+                        ElseIf .FileName.ToLower.EndsWith(".gif") Then 'Speichern als Gif
                             bild.Save(.FileName, System.Drawing.Imaging.ImageFormat.Gif)
-                        ElseIf .FileName.EndsWith(".emf") Then 'Speichern als Emf
+                        ElseIf .FileName.ToLower.EndsWith(".emf") Then 'Speichern als Emf
                             bild.Save(.FileName, System.Drawing.Imaging.ImageFormat.Emf)
-                        ElseIf .FileName.EndsWith(".wmf") Then 'Speichern als Wmf
+                        ElseIf .FileName.ToLower.EndsWith(".wmf") Then 'Speichern als Wmf
                             bild.Save(.FileName, System.Drawing.Imaging.ImageFormat.Wmf)
-                        ElseIf .FileName.EndsWith(".tif") Or .FileName.EndsWith(".tiff") Then 'Speichern als Tiff
+                        ElseIf .FileName.ToLower.EndsWith(".tif") Or .FileName.ToLower.EndsWith(".tiff") Then 'Speichern als Tiff
                             bild.Save(.FileName, System.Drawing.Imaging.ImageFormat.Tiff)
-                        ElseIf .FileName.EndsWith(".exif") Then 'Speichern als Exif
+                        ElseIf .FileName.ToLower.EndsWith(".exif") Then 'Speichern als Exif
                             bild.Save(.FileName, System.Drawing.Imaging.ImageFormat.Exif)
-                        ElseIf .FileName.EndsWith(".ico") Then 'Speichern als Ico(Icon)
+                        ElseIf .FileName.ToLower.EndsWith(".ico") Then 'Speichern als Ico(Icon)
                             bild.Save(.FileName, System.Drawing.Imaging.ImageFormat.Icon)
                         End If
                         ' The chosen path is kept so the next Save writes to the same file without
@@ -48,23 +48,23 @@ Partial Public Class form_mainform
             ' Later saves take the format from the ending of the stored speicherpfad, not from a
             ' dialog.
             Try 'Wird angewendet wenn die Datei bereits gespeichert wurde
-                If speicherpfad.EndsWith(".bmp") Then 'Speichern als Bitmap
+                If speicherpfad.ToLower.EndsWith(".bmp") Then 'Speichern als Bitmap
                     bild.Save(speicherpfad, System.Drawing.Imaging.ImageFormat.Bmp)
-                ElseIf speicherpfad.EndsWith(".jpg") Or speicherpfad.EndsWith(".jpeg") Then 'Speichern als JPG-Bild
+                ElseIf speicherpfad.ToLower.EndsWith(".jpg") Or speicherpfad.ToLower.EndsWith(".jpeg") Then 'Speichern als JPG-Bild
                     bild.Save(speicherpfad, System.Drawing.Imaging.ImageFormat.Jpeg)
-                ElseIf speicherpfad.EndsWith(".png") Then 'Speichern als Png-Grafik
+                ElseIf speicherpfad.ToLower.EndsWith(".png") Then 'Speichern als Png-Grafik
                     bild.Save(speicherpfad, System.Drawing.Imaging.ImageFormat.Png)
-                ElseIf speicherpfad.EndsWith(".gif") Then 'Speichern als Gif
+                ElseIf speicherpfad.ToLower.EndsWith(".gif") Then 'Speichern als Gif
                     bild.Save(speicherpfad, System.Drawing.Imaging.ImageFormat.Gif)
-                ElseIf speicherpfad.EndsWith(".emf") Then 'Speichern als Emf
+                ElseIf speicherpfad.ToLower.EndsWith(".emf") Then 'Speichern als Emf
                     bild.Save(speicherpfad, System.Drawing.Imaging.ImageFormat.Emf)
-                ElseIf speicherpfad.EndsWith(".wmf") Then 'Speichern als Wmf
+                ElseIf speicherpfad.ToLower.EndsWith(".wmf") Then 'Speichern als Wmf
                     bild.Save(speicherpfad, System.Drawing.Imaging.ImageFormat.Wmf)
-                ElseIf speicherpfad.EndsWith(".tif") Or speicherpfad.EndsWith(".tiff") Then 'Speichern als Tiff
+                ElseIf speicherpfad.ToLower.EndsWith(".tif") Or speicherpfad.ToLower.EndsWith(".tiff") Then 'Speichern als Tiff
                     bild.Save(speicherpfad, System.Drawing.Imaging.ImageFormat.Tiff)
-                ElseIf speicherpfad.EndsWith(".exif") Then 'Speichern als Exif
+                ElseIf speicherpfad.ToLower.EndsWith(".exif") Then 'Speichern als Exif
                     bild.Save(speicherpfad, System.Drawing.Imaging.ImageFormat.Exif)
-                ElseIf speicherpfad.EndsWith(".ico") Then 'Speichern als Ico(Icon)
+                ElseIf speicherpfad.ToLower.EndsWith(".ico") Then 'Speichern als Ico(Icon)
                     bild.Save(speicherpfad, System.Drawing.Imaging.ImageFormat.Icon)
                 End If
             Catch ex As Exception
@@ -90,23 +90,23 @@ Partial Public Class form_mainform
                 ' The dialog is preset with "Picture1" as the suggested file name.
                 .FileName = "Picture1"
                 If .ShowDialog() = DialogResult.OK And .FileName <> "" Then
-                    If .FileName.EndsWith(".bmp") Then 'Speichern als Bitmap
+                    If .FileName.ToLower.EndsWith(".bmp") Then 'Speichern als Bitmap
                         speicherbild.Save(.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-                    ElseIf .FileName.EndsWith(".jpg") Or .FileName.EndsWith(".jpeg") Then 'Speichern als JPG-Bild
+                    ElseIf .FileName.ToLower.EndsWith(".jpg") Or .FileName.ToLower.EndsWith(".jpeg") Then 'Speichern als JPG-Bild
                         speicherbild.Save(.FileName, System.Drawing.Imaging.ImageFormat.Jpeg)
-                    ElseIf .FileName.EndsWith(".png") Then 'Speichern als Png-Grafik
+                    ElseIf .FileName.ToLower.EndsWith(".png") Then 'Speichern als Png-Grafik
                         speicherbild.Save(.FileName, System.Drawing.Imaging.ImageFormat.Png)
-                    ElseIf .FileName.EndsWith(".gif") Then 'Speichern als Gif
+                    ElseIf .FileName.ToLower.EndsWith(".gif") Then 'Speichern als Gif
                         speicherbild.Save(.FileName, System.Drawing.Imaging.ImageFormat.Gif)
-                    ElseIf .FileName.EndsWith(".emf") Then 'Speichern als Emf
+                    ElseIf .FileName.ToLower.EndsWith(".emf") Then 'Speichern als Emf
                         speicherbild.Save(.FileName, System.Drawing.Imaging.ImageFormat.Emf)
-                    ElseIf .FileName.EndsWith(".wmf") Then 'Speichern als Wmf
+                    ElseIf .FileName.ToLower.EndsWith(".wmf") Then 'Speichern als Wmf
                         speicherbild.Save(.FileName, System.Drawing.Imaging.ImageFormat.Wmf)
-                    ElseIf .FileName.EndsWith(".tif") Or .FileName.EndsWith(".tiff") Then 'Speichern als Tiff
+                    ElseIf .FileName.ToLower.EndsWith(".tif") Or .FileName.ToLower.EndsWith(".tiff") Then 'Speichern als Tiff
                         speicherbild.Save(.FileName, System.Drawing.Imaging.ImageFormat.Tiff)
-                    ElseIf .FileName.EndsWith(".exif") Then 'Speichern als Exif
+                    ElseIf .FileName.ToLower.EndsWith(".exif") Then 'Speichern als Exif
                         speicherbild.Save(.FileName, System.Drawing.Imaging.ImageFormat.Exif)
-                    ElseIf .FileName.EndsWith(".ico") Then 'Speichern als Ico(Icon)
+                    ElseIf .FileName.ToLower.EndsWith(".ico") Then 'Speichern als Ico(Icon)
                         speicherbild.Save(.FileName, System.Drawing.Imaging.ImageFormat.Icon)
                     End If
                     speicherpfad = .FileName 'Speicherpfad festhalten
