@@ -208,7 +208,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub SaveAs_AsksForANameEachTime()
         UI.Oeffnen(14, 12, Color.Red)
-        For Each ziel As String In {UI.Temppfad(".png"), UI.Temppfad(".bmp")}
+        For Each ziel As String In {UI.Temppfad(".png"), UI.Temppfad(".BMP")}
             UI.Run(Sub()
                        UI.Dateidialog(ziel)
                        Main.SpeichernAlsToolStripMenuItem.PerformClick()
