@@ -39,7 +39,8 @@ Public Class class_Picture2AscII
 #End Region
 
     ''' <summary>
-    ''' GDI+ keeps the file locked for as long as the loaded bitmap lives, until Dispose.
+    ''' GDI+ keeps the file locked for as long as the loaded bitmap lives, until Dispose or the
+    ''' next Load.
     ''' </summary>
     Sub Load(ByVal pictureFile As String)
         Dim myTextFile As New FileInfo(pictureFile)
@@ -47,11 +48,13 @@ Public Class class_Picture2AscII
         If Not myTextFile.Exists Then
             Throw New FileNotFoundException("Picture not Found!", myTextFile.FullName)
         End If
+        If myPicture IsNot Nothing Then myPicture.Dispose()
         myPicture = New System.Drawing.Bitmap(pictureFile)
     End Sub
 
     Sub Load(ByVal picture As System.Drawing.Bitmap)
         ' A clone is kept so the caller may change or dispose its own bitmap afterwards.
+        If myPicture IsNot Nothing Then myPicture.Dispose()
         myPicture = DirectCast(picture.Clone, System.Drawing.Bitmap)
     End Sub
 
@@ -130,9 +133,9 @@ Public Class class_Picture2AscII
     ''' An existing file of that name is overwritten.
     ''' </summary>
     Sub Save(ByVal fileName As String)
-        Dim sw As New System.IO.StreamWriter(fileName)
-        sw.Write(ToString)
-        sw.Close()
+        Using sw As New System.IO.StreamWriter(fileName)
+            sw.Write(ToString)
+        End Using
     End Sub
 
 #Region "Properties"

@@ -33,7 +33,9 @@ Public Class class_getimage
             Try
                 ' Program files and libraries give their shell icon, not pixel content, always at
                 ' the large size.
-                bit = tempico.Extract(path, IconSize.Large).ToBitmap
+                Using ico As Icon = tempico.Extract(path, IconSize.Large)
+                    bit = ico.ToBitmap
+                End Using
             Catch ex As Exception
                 eventhandler.ShowError("Could not open File!", ex)
             End Try
@@ -89,6 +91,8 @@ Public Class class_IconEntpacker
     dwFileAttributes As Int32, ByRef psfi As SHFILEINFO, ByVal _
     ByValcbFileInfo As Int32, ByVal uFlags As Int32) As Int32
 
+    Private Declare Function DestroyIcon Lib "user32" (ByVal hIcon As IntPtr) As Boolean
+
     Private Const SHGFI_ICON As Int32 = &H100
     Private Const SHGFI_SMALLICON As Int32 = &H1
     Private Const SHGFI_LARGEICON As Int32 = &H0
@@ -120,8 +124,11 @@ Public Class class_IconEntpacker
         SHGetFileInfo(File, FileAttr, _
             SIF, SizeOfSIF, uFlags)
 
-        ' And to conclude, Get the icon and return the file icon
-        Return Icon.FromHandle(SIF.hIcon)
+        ' And to conclude, Get the icon and return a copy that owns its handle, so the shell's
+        ' handle can be destroyed here
+        Dim ico As Icon = CType(Icon.FromHandle(SIF.hIcon).Clone(), Icon)
+        DestroyIcon(SIF.hIcon)
+        Return ico
     End Function
 
     ''' <summary>

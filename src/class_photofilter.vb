@@ -96,7 +96,7 @@ Public Class class_effectfunctions
         Dim Offsetd1 As Integer = 0
         Dim Offsetd2 As Integer = (bmp.Width * 4)
         Dim Offsetd3 As Integer = (bmp.Width * 8)
-        For x As Integer = 0 To ((bmp.Width - 2) * bmp.Height)
+        For x As Integer = 0 To ((bmp.Height - 2) * bmp.Width)
 
             ' Matrix(column, row): the first index is the horizontal position in the window. The
             ' three lines handle bytes 0, 1 and 2 of the pixel.

@@ -9,7 +9,7 @@ Public Class class_webpic
 
         'Clean provided URL
         Dim strURL As String = Trim(ImageURL)
-        If Not strURL.ToLower().StartsWith("http://") Then strURL = "http://" & strURL
+        If Not strURL.ToLower().StartsWith("http://") AndAlso Not strURL.ToLower().StartsWith("https://") Then strURL = "http://" & strURL
 
         'Download data into memory stream
         Dim objWC As New WebClient

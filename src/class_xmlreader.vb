@@ -11,9 +11,12 @@ Public Class class_xmlreader
         xmlre.XmlResolver = Nothing
         ' The root element must be "Byte-Array", holding Base64 text. FromBase64String ignores the
         ' line breaks the writer puts in.
-        xmlre.ReadStartElement("Byte-Array")
-        Bytearray = xmlre.ReadString()
-        xmlre.Close()
+        Try
+            xmlre.ReadStartElement("Byte-Array")
+            Bytearray = xmlre.ReadString()
+        Finally
+            xmlre.Close()
+        End Try
         Dim data() As Byte = Convert.FromBase64String(Bytearray)
         Dim stream As New IO.MemoryStream(data)
         tempbit = New Bitmap(stream)

@@ -14,6 +14,7 @@ Public Class class_xmlwriter
 
         ' Stored as JPEG, so the round trip is lossy and drops transparency.
         zwischenbit.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
+        zwischenbit.Dispose()
 
         Dim bytes() As Byte
         bytes = ms.ToArray()

@@ -210,9 +210,9 @@ Public Class clsGrafics
         Dim bdata As BitmapData
         Dim val As Integer
 
-        ' lfactor = 255/(255-LowValue). With LowValue 55 it is 1.275, so 55 maps to 0 and 255
-        ' stays at 255.
-        If Not HCorr.LowValue = 255 Then lfactor = -255 / (HCorr.LowValue - 255)
+        ' lfactor = 255/(255-L), L being LowValue where the high pass puts it. With LowValue 55
+        ' alone it is 1.275, so 55 maps to 0 and 255 stays at 255; with HighValue 200, L is 70.
+        If Not HCorr.LowValue = 255 Then lfactor = -255 / (HCorr.LowValue * 255 / HCorr.HighValue - 255)
         ' With HighValue 200 the factor is 1.275, so 200 maps to 255 and 100 maps to 128.
         If Not HCorr.HighValue = 255 Then factor = 255 / HCorr.HighValue
         For i As Integer = 0 To 255

@@ -420,8 +420,8 @@ Module ModAaform
                 Dim dx, dy As Integer
                 For dx = dminX To dmaxX - 1
                     For dy = dminY To dmaxY - 1
-                        ' ignore pixels that don't lie within the destination array
-                        If (dx >= 0) And (dx < maxX) And (dy >= 0) And (dy < maxY) Then
+                        ' ignore pixels that don't lie within the destination array (from minX, minY)
+                        If (dx >= minX) And (dx < minX + maxX) And (dy >= minY) And (dy < minY + maxY) Then
                             ' get the offset pixel locations from the destination pixel grid
                             For i = 0 To 3
                                 ' Shift so destination pixel (dx, dy) spans 0 to 1.
@@ -437,10 +437,10 @@ Module ModAaform
                                 ' the source are read, and A adds up coverage. A pixel half
                                 ' covered by red 200 and half by red 100 ends with R = 150 and A =
                                 ' 1.
-                                array(dx, dy).R += fraction * SrcPic.GetPixel(x, y).R
-                                array(dx, dy).G += fraction * SrcPic.GetPixel(x, y).G
-                                array(dx, dy).B += fraction * SrcPic.GetPixel(x, y).B
-                                array(dx, dy).A += fraction
+                                array(dx - minX, dy - minY).R += fraction * SrcPic.GetPixel(x, y).R
+                                array(dx - minX, dy - minY).G += fraction * SrcPic.GetPixel(x, y).G
+                                array(dx - minX, dy - minY).B += fraction * SrcPic.GetPixel(x, y).B
+                                array(dx - minX, dy - minY).A += fraction
                             End If
                         End If
                     Next dy
@@ -480,8 +480,12 @@ Module ModAaform
                         ' don't blend alpha value (transparency)
                         DstPic.SetPixel(minX + x, minY + y, Color.FromArgb(255 * array(x, y).A, ByteRange(array(x, y).R / array(x, y).A), ByteRange(array(x, y).G / array(x, y).A), ByteRange(array(x, y).B / array(x, y).A)))
                     Else
-                        ' blend alpha value (transparency)
-                        DstPic.SetPixel(minX + x, minY + y, Color.FromArgb(((array(x, y).A + DstPic.GetPixel(minX + x, minY + y).A) / 2) * 255, ByteRange(array(x, y).R + ((1 - array(x, y).A) * (255 / DstPic.GetPixel(minX + x, minY + y).A)) * DstPic.GetPixel(minX + x, minY + y).R), ByteRange(array(x, y).G + ((1 - array(x, y).A) * (255 / DstPic.GetPixel(minX + x, minY + y).A)) * DstPic.GetPixel(minX + x, minY + y).G), ByteRange(array(x, y).B + ((1 - array(x, y).A) * (255 / DstPic.GetPixel(minX + x, minY + y).A)) * DstPic.GetPixel(minX + x, minY + y).B)))
+                        ' blend alpha value (transparency): the uncovered part shows the destination
+                        ' pixel, its alpha taken as 0 to 1. Over opaque black, A = 0.4 of red 200
+                        ' gives alpha 255 and red 80; over a transparent pixel, alpha 102 and red 200.
+                        Dim dstCol As Color = DstPic.GetPixel(minX + x, minY + y)
+                        Dim alpha As Double = array(x, y).A + (1 - array(x, y).A) * dstCol.A / 255
+                        DstPic.SetPixel(minX + x, minY + y, Color.FromArgb(ByteRange(alpha * 255), ByteRange((array(x, y).R + (1 - array(x, y).A) * dstCol.A / 255 * dstCol.R) / alpha), ByteRange((array(x, y).G + (1 - array(x, y).A) * dstCol.A / 255 * dstCol.G) / alpha), ByteRange((array(x, y).B + (1 - array(x, y).A) * dstCol.A / 255 * dstCol.B) / alpha)))
                     End If
                 End If
             Next y

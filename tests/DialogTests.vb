@@ -302,6 +302,14 @@ Public Class DialogRuleTests
         ziel = Bild(Color.Blue)
         Assert.False(ModAaform.Transform(Bild(Color.Red), ziel, x, y, Function(p) True))
         Assert.Equal(Color.Blue.ToArgb(), ziel.GetPixel(2, 2).ToArgb())
+        ' Corners away from 0,0 cover the destination pixels there.
+        Assert.True(ModAaform.Transform(Bild(Color.Red), ziel, {1.0, 3, 3, 1}, {1.0, 1, 3, 3}, Nothing))
+        Assert.Equal(Color.Red.ToArgb(), ziel.GetPixel(1, 1).ToArgb())
+        Assert.Equal(Color.Blue.ToArgb(), ziel.GetPixel(0, 0).ToArgb())
+        ' Without SetAlpha a quarter covered pixel is blended over the opaque blue.
+        ziel = Bild(Color.Blue)
+        Assert.True(ModAaform.Transform(Bild(Color.Red), ziel, {0.0, 2.25, 2.25, 0}, {0.0, 0, 2, 2}, Nothing, False))
+        Assert.Equal(Color.FromArgb(64, 0, 191).ToArgb(), ziel.GetPixel(2, 0).ToArgb())
     End Sub
 
     <Fact>

@@ -240,6 +240,13 @@ Public Class MainWindowTests
                    Assert.Equal(New Size(24, 18), Main.bild.Size)
                    Assert.Equal(Color.Blue.ToArgb(), Main.bild.GetPixel(3, 3).ToArgb())
                End Sub)
+        ' An https address is kept: the request reaches the server (a bare port, so the handshake fails).
+        Dim server As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        server.Start()
+        Dim anfrage = server.AcceptTcpClientAsync().ContinueWith(Sub(t) t.Result.Close())
+        Assert.ThrowsAny(Of Exception)(Function() class_webpic.WebPic("https://127.0.0.1:" & CType(server.LocalEndpoint, Net.IPEndPoint).Port & "/datei"))
+        Assert.True(anfrage.Wait(5000))
+        server.Stop()
     End Sub
 
     <Fact>
@@ -436,6 +443,13 @@ Public Class MainWindowTests
                    Assert.Equal(gerade, Main.bild.GetPixel(3, 10))
                    Assert.Equal(heller, Main.bild.GetPixel(10, 9).G > daneben.G)
                    Assert.NotEqual(daneben, Main.bild.GetPixel(10, 9))
+               End Sub)
+        ' The same in a picture more than twice as wide as high.
+        UI.Oeffnen(50, 20, Color.Gray)
+        UI.Run(Sub()
+                   Main.bild.SetPixel(10, 10, Color.White)
+                   Menue(menuname).PerformClick()
+                   Assert.NotEqual(Color.Gray.ToArgb(), Main.bild.GetPixel(10, 9).ToArgb())
                End Sub)
     End Sub
 

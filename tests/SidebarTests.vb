@@ -68,6 +68,13 @@ Public Class SidebarTests
                    UI.Maus(histogramm, "MouseUp", breite \ 2, 10)
                    Assert.InRange(CInt(Main.bild.GetPixel(5, 5).R), 190, 210)
                End Sub)
+        ' Both levels at once: the low one still goes to 0 and the high one to 255.
+        Dim bild As New Bitmap(2, 1)
+        bild.SetPixel(0, 0, Grau(55))
+        bild.SetPixel(1, 0, Grau(200))
+        clsGrafics.EditHist(bild, New HistCorr With {.LowValue = 55, .HighValue = 200})
+        Assert.Equal(Grau(0).ToArgb(), bild.GetPixel(0, 0).ToArgb())
+        Assert.Equal(Grau(255).ToArgb(), bild.GetPixel(1, 0).ToArgb())
     End Sub
 
 #Region "Layers"
