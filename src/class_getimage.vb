@@ -14,19 +14,19 @@ Public Class class_getimage
         ' thrown to the caller.
         Dim bit As New Bitmap(10, 10)
         ' Everything not on this list of special endings is handed to Image.FromFile.
-        If path.EndsWith(".tga") = False And path.EndsWith(".exe") = False And path.EndsWith(".dll") = False And path.EndsWith(".psd") = False And path.EndsWith(".xml") = False And path.EndsWith(".ocx") = False Then
+        If path.ToLower.EndsWith(".tga") = False And path.ToLower.EndsWith(".exe") = False And path.ToLower.EndsWith(".dll") = False And path.ToLower.EndsWith(".psd") = False And path.ToLower.EndsWith(".xml") = False And path.ToLower.EndsWith(".ocx") = False Then
             Try
                 bit = Image.FromFile(path)
             Catch ex As Exception
                 eventhandler.ShowError("Could not open File!", ex)
             End Try
-        ElseIf path.EndsWith(".tga") = True Then
+        ElseIf path.ToLower.EndsWith(".tga") = True Then
             Try
                 bit = ImageCodecTGA.TargaImage.LoadTargaImage(path) 'tga
             Catch ex As Exception
                 eventhandler.ShowError("Could not open File!", ex)
             End Try
-        ElseIf path.EndsWith(".exe") = True Or path.EndsWith(".dll") = True Or path.EndsWith(".ocx") = True Then
+        ElseIf path.ToLower.EndsWith(".exe") = True Or path.ToLower.EndsWith(".dll") = True Or path.ToLower.EndsWith(".ocx") = True Then
             Dim tempico As New class_IconEntpacker
 
             tempico = New class_IconEntpacker
@@ -39,7 +39,7 @@ Public Class class_getimage
             Catch ex As Exception
                 eventhandler.ShowError("Could not open File!", ex)
             End Try
-        ElseIf path.EndsWith(".psd") = True Then
+        ElseIf path.ToLower.EndsWith(".psd") = True Then
             Try
                 Dim psdLoader As ImageCodecPSD.CPSD = New ImageCodecPSD.CPSD()
                 psdLoader.Load(path)
@@ -48,7 +48,7 @@ Public Class class_getimage
                 eventhandler.ShowError("Could not open File!", ex)
             End Try
 
-        ElseIf path.EndsWith(".xml") = True Then
+        ElseIf path.ToLower.EndsWith(".xml") = True Then
             Try
                 Dim xmlreader As New class_xmlreader
                 ' Only a file in the format written by class_xmlwriter can be read here.

@@ -181,9 +181,10 @@ Public Class FileJobTests
         Assert.Equal(New Size(3, 2), bild.Size)
         Assert.Equal(Color.Blue.ToArgb(), bild.GetPixel(2, 0).ToArgb())
         Assert.Equal(Color.Red.ToArgb(), bild.GetPixel(2, 1).ToArgb())
-        ' Paste From reads the file with its ending in capitals too.
+        ' Open and Paste From read the file with its ending in capitals too.
         Dim gross As String = Path.ChangeExtension(pfad, ".TGA")
         File.Copy(pfad, gross)
+        Assert.Equal(Color.Blue.ToArgb(), Oeffnen(gross).GetPixel(2, 0).ToArgb())
         UI.Run(Sub()
                    UI.Dateidialog(gross)
                    Main.PasteToolStripMenuItem.PerformClick()
