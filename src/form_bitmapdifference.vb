@@ -1,7 +1,7 @@
 Public Class form_bitmapdifference
     Dim core As New class_core
     Dim eventhandler As New class_core.eventhandler
-    Public Function BmpDiff(ByRef Image1 As Bitmap, ByRef Image2 As Bitmap) As Bitmap
+    Public Function BmpDiff(ByRef Image1 As Bitmap, ByVal Image2 As Bitmap) As Bitmap
         Dim C1, C2 As Color
         Dim R3, G3, B3 As Integer
         Dim Result As New Bitmap(Image1.Width, Image1.Height)
@@ -42,10 +42,11 @@ Public Class form_bitmapdifference
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         With opendlg1
-            .ShowDialog()
-            ' Both buttons share opendlg1, so cancelling reloads the last file chosen by either
-            ' button.
+            ' Both buttons share opendlg1, so FileName may hold the other button's file; Cancel
+            ' loads nothing.
+            If .ShowDialog() <> DialogResult.OK Then Exit Sub
             If .FileName <> "" Then
+                If previewbox1.BackgroundImage IsNot Nothing Then previewbox1.BackgroundImage.Dispose()
                 previewbox1.BackgroundImage = Image.FromFile(.FileName)
             End If
         End With
@@ -53,8 +54,9 @@ Public Class form_bitmapdifference
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         With opendlg1
-            .ShowDialog()
+            If .ShowDialog() <> DialogResult.OK Then Exit Sub
             If .FileName <> "" Then
+                If previewbox2.BackgroundImage IsNot Nothing Then previewbox2.BackgroundImage.Dispose()
                 previewbox2.BackgroundImage = Image.FromFile(.FileName)
             End If
         End With

@@ -30,19 +30,23 @@ Public Class form_colorfilter
     Public trackb As Integer = 0
 
     Private Sub TrackBar1_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar1.Scroll, trackblau.Scroll, trackgruen.Scroll, trackrot.Scroll
+        Aktualisieren()
         trackr = trackrot.Value
         trackg = trackgruen.Value
         trackb = trackblau.Value
-        Aktualisieren()
 
     End Sub
     Dim filterbit As Bitmap
     Dim filtergraph As Graphics
     Public Sub Aktualisieren()
-        ' Lowering Maximum below a slider's Value pulls that Value down to the new cap.
+        ' Lowering Maximum below a slider's Value pulls that Value down to the new cap (set here
+        ' too, as Mono leaves the Value above it).
         trackrot.Maximum = (TrackBar1.Value)
         trackgruen.Maximum = (TrackBar1.Value)
         trackblau.Maximum = (TrackBar1.Value)
+        trackrot.Value = Math.Min(trackrot.Value, TrackBar1.Value)
+        trackgruen.Value = Math.Min(trackgruen.Value, TrackBar1.Value)
+        trackblau.Value = Math.Min(trackblau.Value, TrackBar1.Value)
 
         Label5.Text = "R = " & trackrot.Value
         Label6.Text = "G = " & trackgruen.Value
@@ -64,13 +68,17 @@ Public Class form_colorfilter
         filtergraph.DrawLine(Pens.Blue, 171, trackgruen.Value, 255, trackblau.Value)
 
 
-        ' GDI+ draws with y growing downward, so the graph is rotated 180 degrees to put level 0
-        ' at the bottom. The rotation also mirrors it left to right, so red ends up on the right.
-        filterbit.RotateFlip(RotateFlipType.Rotate180FlipNone)
+        ' GDI+ draws with y growing downward, so the graph is flipped vertically to put level 0
+        ' at the bottom; red stays on the left.
+        filtergraph.Dispose()
+        filterbit.RotateFlip(RotateFlipType.RotateNoneFlipY)
+        Dim altbild As Image = PictureBox1.Image
         PictureBox1.Image = filterbit
+        If altbild IsNot Nothing Then altbild.Dispose()
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If bg1.IsBusy Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         bg1.RunWorkerAsync()
     End Sub
@@ -97,6 +105,7 @@ Public Class form_colorfilter
     Private Sub bg1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bg1.RunWorkerCompleted
 
         Try
+            If e.Error IsNot Nothing Then Throw e.Error
             ' RunWorkerCompleted runs on the UI thread here, so the main form can be updated
             ' directly.
             form_mainform.bild = filterbitmap
@@ -104,6 +113,8 @@ Public Class form_colorfilter
             Me.Cursor = Cursors.Arrow
             core.AddLog("Effect: Color Filter")
         Catch ex As Exception
+            Me.Cursor = Cursors.Arrow
+            eventhandler.ShowError(core.errortext, ex)
         End Try
     End Sub
 End Class

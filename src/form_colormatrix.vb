@@ -8,8 +8,8 @@ Public Class form_colormatrix
     End Sub
     Private Sub form_colormatrix_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            ' The copy is taken only once, when the form opens. If cloning fails, bitclone stays
-            ' Nothing and Apply reports the error through ShowError.
+            ' Apply takes the copy again from the picture shown then, so its size always fits;
+            ' a clone that fails there is reported through ShowError.
             bitclone = form_mainform.bild.Clone
         Catch
         End Try
@@ -17,6 +17,7 @@ Public Class form_colormatrix
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Try
+            bitclone = form_mainform.bild.Clone
             bitclonegrafik = Graphics.FromImage(bitclone)
             ' Rows are red, green, blue, alpha and a constant term; the designer's ones on the
             ' diagonal make the default an identity. Row 4 adds offsets, so Matrix40 = 0.5 adds
@@ -24,7 +25,8 @@ Public Class form_colormatrix
             Dim colorm As New System.Drawing.Imaging.ColorMatrix(New Single()() {New Single() {Convert.ToSingle(Matrix00.Value), Convert.ToSingle(Matrix01.Value), Convert.ToSingle(Matrix02.Value), Convert.ToSingle(Matrix03.Value), Convert.ToSingle(Matrix04.Value)}, New Single() {Convert.ToSingle(Matrix10.Value), Convert.ToSingle(Matrix11.Value), Convert.ToSingle(Matrix12.Value), Convert.ToSingle(Matrix13.Value), Convert.ToSingle(Matrix14.Value)}, New Single() {Convert.ToSingle(Matrix20.Value), Convert.ToSingle(Matrix21.Value), Convert.ToSingle(Matrix22.Value), Convert.ToSingle(Matrix23.Value), Convert.ToSingle(Matrix24.Value)}, New Single() {Convert.ToSingle(Matrix30.Value), Convert.ToSingle(Matrix31.Value), Convert.ToSingle(Matrix32.Value), Convert.ToSingle(Matrix33.Value), Convert.ToSingle(Matrix34.Value)}, New Single() {Convert.ToSingle(Matrix40.Value), Convert.ToSingle(Matrix41.Value), Convert.ToSingle(Matrix42.Value), Convert.ToSingle(Matrix43.Value), Convert.ToSingle(Matrix44.Value)}})
             Dim iatt As New System.Drawing.Imaging.ImageAttributes
             iatt.SetColorMatrix(colorm)
-            bitclonegrafik.DrawImage(form_mainform.bildanzeige.Image, form_mainform.bildanzeige.ClientRectangle, 0, 0, bitclone.Width, bitclone.Height, GraphicsUnit.Pixel, iatt)
+            bitclonegrafik.DrawImage(form_mainform.bildanzeige.Image, New Rectangle(0, 0, bitclone.Width, bitclone.Height), 0, 0, bitclone.Width, bitclone.Height, GraphicsUnit.Pixel, iatt)
+            iatt.Dispose()
             ' Releases the drawing surface before the bitmap is passed to bildupdate.
             bitclonegrafik.Dispose()
             form_mainform.bildupdate(bitclone, True)

@@ -55,6 +55,7 @@ Public Class form_edgedetect
 
         If CheckIfAllComboItemIsSelected() = False Then
             eventhandler.ShowError("Please select a valid edge detection type!")
+            Exit Sub
         Else
             If ComboBox1.SelectedItem = ComboBox1.Items(0) Then
                 ' Any return value is discarded, so only changes made to bild itself reach

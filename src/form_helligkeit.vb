@@ -44,6 +44,7 @@ Partial Public Class form_helligkeit
                 ' Draw the original image, applying the  
                 ' color matrix.
                 .grafik.DrawImage(.bild, .bildanzeige.ClientRectangle, 0, 0, .bild.Width, .bild.Height, GraphicsUnit.Pixel, imgAtt)
+                imgAtt.Dispose()
 
 
                 .grafik.Dispose()

@@ -3,8 +3,8 @@ Public Class form_importmatrix
    
     Dim eventhandler As New class_core.eventhandler
     ''' <summary>
-    ''' Holds the 25 digits row by row. It is kept between loads and is all zeros until a file is
-    ''' read.
+    ''' Holds the 25 digits row by row. It is all zeros until a file is read, and each load clears it
+    ''' first.
     ''' </summary>
     Dim matrixarray(24) As Integer
    
@@ -28,10 +28,11 @@ Public Class form_importmatrix
         If fehleraufgetreten = True Then
             Try
                 o = 0
+                Array.Clear(matrixarray, 0, matrixarray.Length)
                 Do
                     ' The whole file is read again for every character. A file shorter than 25
-                    ' characters throws here and leaves the remaining entries from the previous
-                    ' load. Characters after the 25th are ignored.
+                    ' characters throws here and leaves the remaining entries at 0. Characters
+                    ' after the 25th are ignored.
                     checkzahl4 = Convert.ToInt32(My.Computer.FileSystem.ReadAllText(pfadtxt1.Text)(o))
                     ' 49 and 48 are the character codes of '1' and '0'. Any other character counts
                     ' as 0.
@@ -116,6 +117,7 @@ Public Class form_importmatrix
                 attr = New ImageAttributes()
                 attr.SetColorMatrix(farbmatrix)
                 .grafik.DrawImage(.bildanzeige.Image, .bildanzeige.ClientRectangle, 0, 0, .bild.Width, .bild.Height, GraphicsUnit.Pixel, attr)
+                attr.Dispose()
                 ' grafik is disposed after this single draw, so nothing later in this method may
                 ' draw with it.
                 .grafik.Dispose()

@@ -22,6 +22,14 @@ Public Class DialogTests
         UI.Warten(Function() Not f.bg1.IsBusy)
         UI.Run(Sub()
                    Gleich(120, 150, 100, Main.bild.GetPixel(3, 3))
+                   ' A Maximum below the channels caps them too.
+                   f.TrackBar1.Value = 110
+                   UI.Ausloesen(f.TrackBar1, "Scroll", EventArgs.Empty)
+                   f.Button1.PerformClick()
+               End Sub)
+        UI.Warten(Function() Not f.bg1.IsBusy)
+        UI.Run(Sub()
+                   Gleich(110, 110, 100, Main.bild.GetPixel(3, 3))
                    f.Close()
                End Sub)
     End Sub

@@ -445,7 +445,11 @@ Public Class MainWindowTests
         UI.Oeffnen(10, 10, Color.FromArgb(200, 150, 100))
         UI.Run(Sub() Main.colorfilterToolStripMenuItem.PerformClick())
         Dim filter As form_colorfilter = UI.Run(Function() Forms.form_colorfilter)
-        UI.Run(Sub() filter.Button1.PerformClick())
+        ' A second click while the worker runs is ignored.
+        UI.Run(Sub()
+                   filter.Button1.PerformClick()
+                   filter.Button1.PerformClick()
+               End Sub)
         UI.Warten(Function() Not filter.bg1.IsBusy)
         UI.Run(Sub()
                    Assert.Equal(Color.FromArgb(200, 150, 100), Main.bild.GetPixel(5, 5))
@@ -481,7 +485,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub ColorMatrix_AppliesTheEnteredMatrix()
-        UI.Oeffnen(10, 10, Color.FromArgb(100, 100, 100))
+        UI.Oeffnen(10, 10, Function(x, y) Color.FromArgb(x * 20, 100, 100))
         UI.Run(Sub()
                    Main.ColorMatrixToolStripMenuItem.PerformClick()
                    With Forms.form_colormatrix
@@ -489,6 +493,12 @@ Public Class MainWindowTests
                        .Button2.PerformClick()
                    End With
                    Assert.Equal(Color.FromArgb(100, 0, 100), Main.bild.GetPixel(5, 5))
+                   ' A picture zoomed while the dialog is open keeps its size and each pixel its place.
+                   Main.zoommenubut1.PerformClick()
+                   Dim vorher As Color = Main.bild.GetPixel(15, 5)
+                   Forms.form_colormatrix.Button2.PerformClick()
+                   Assert.Equal(New Size(20, 20), Main.bild.Size)
+                   Assert.Equal(vorher, Main.bild.GetPixel(15, 5))
                    Forms.form_colormatrix.Close()
                End Sub)
     End Sub
