@@ -54,6 +54,9 @@ Public Class form_colorfilter
 
         filterbit = New Bitmap(256, 256)
         filtergraph = Graphics.FromImage(filterbit)
+        ' GDI+ draws with y growing downward, so the graph is drawn flipped vertically to put level
+        ' 0 at the bottom, with red on the left.
+        filtergraph.Transform = New Drawing2D.Matrix(1, 0, 0, -1, 0, 255)
 
         filtergraph.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
 
@@ -68,10 +71,7 @@ Public Class form_colorfilter
         filtergraph.DrawLine(Pens.Blue, 171, trackgruen.Value, 255, trackblau.Value)
 
 
-        ' GDI+ draws with y growing downward, so the graph is flipped vertically to put level 0
-        ' at the bottom; red stays on the left.
         filtergraph.Dispose()
-        filterbit.RotateFlip(RotateFlipType.RotateNoneFlipY)
         Dim altbild As Image = PictureBox1.Image
         PictureBox1.Image = filterbit
         If altbild IsNot Nothing Then altbild.Dispose()
