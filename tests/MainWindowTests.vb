@@ -184,7 +184,7 @@ Public Class MainWindowTests
     <InlineData(".wmf", True)>
     <InlineData(".exif", True)>
     <InlineData(".ico", True)>
-    <InlineData(".PNG", False)>
+    <InlineData(".PNG", True)>
     Public Sub Save_WritesTheTypeOfTheEndingAndThenSavesToTheSameFile(ByVal endung As String, ByVal geschrieben As Boolean)
         UI.Oeffnen(10, 10, Color.Red)
         Dim ziel As String = UI.Temppfad(endung)
