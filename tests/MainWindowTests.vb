@@ -36,12 +36,17 @@ Public Class MainWindowTests
                End Sub)
     End Sub
 
+    ' Exit with an unsaved picture open: the save question that it shows.
+    Private Shared Function SpeichernFrage() As form_speichern
+        UI.Oeffnen(20, 20, Color.Red)
+        UI.Run(Sub() Main.BeendenToolStripMenuItem.PerformClick())
+        Return UI.Offen(Of form_speichern)().Single()
+    End Function
+
     <Fact>
     Public Sub Exit_AsksToSaveAnUnsavedPictureAndNoClosesTheWindow()
-        UI.Oeffnen(20, 20, Color.Red)
+        Dim frage As form_speichern = SpeichernFrage()
         Dim fenster As form_mainform = UI.Run(Function() Main)
-        UI.Run(Sub() Main.BeendenToolStripMenuItem.PerformClick())
-        Dim frage As form_speichern = UI.Offen(Of form_speichern)().Single()
         Assert.False(UI.Run(Function() fenster.IsDisposed))
         ' Yes, then Cancel in the file dialog, keeps both windows open.
         UI.Run(Sub()
@@ -55,10 +60,8 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub Exit_YesSavesUnderTheChosenNameInAnyCase()
-        UI.Oeffnen(20, 20, Color.Red)
+        Dim frage As form_speichern = SpeichernFrage()
         Dim fenster As form_mainform = UI.Run(Function() Main)
-        UI.Run(Sub() Main.BeendenToolStripMenuItem.PerformClick())
-        Dim frage As form_speichern = UI.Offen(Of form_speichern)().Single()
         Dim ziel As String = UI.Temppfad(".PNG")
         UI.Run(Sub()
                    UI.Dateidialog(ziel)
@@ -173,27 +176,26 @@ Public Class MainWindowTests
     End Sub
 
     <Theory>
-    <InlineData(".bmp", True)>
-    <InlineData(".jpg", True)>
-    <InlineData(".jpeg", True)>
-    <InlineData(".png", True)>
-    <InlineData(".gif", True)>
-    <InlineData(".tif", True)>
-    <InlineData(".tiff", True)>
-    <InlineData(".emf", True)>
-    <InlineData(".wmf", True)>
-    <InlineData(".exif", True)>
-    <InlineData(".ico", True)>
-    <InlineData(".PNG", True)>
-    Public Sub Save_WritesTheTypeOfTheEndingAndThenSavesToTheSameFile(ByVal endung As String, ByVal geschrieben As Boolean)
+    <InlineData(".bmp")>
+    <InlineData(".jpg")>
+    <InlineData(".jpeg")>
+    <InlineData(".png")>
+    <InlineData(".gif")>
+    <InlineData(".tif")>
+    <InlineData(".tiff")>
+    <InlineData(".emf")>
+    <InlineData(".wmf")>
+    <InlineData(".exif")>
+    <InlineData(".ico")>
+    <InlineData(".PNG")>
+    Public Sub Save_WritesTheTypeOfTheEndingAndThenSavesToTheSameFile(ByVal endung As String)
         UI.Oeffnen(10, 10, Color.Red)
         Dim ziel As String = UI.Temppfad(endung)
         UI.Run(Sub()
                    UI.Dateidialog(ziel)
                    Main.SpeichernToolStripMenuItem.PerformClick()
                End Sub)
-        Assert.Equal(geschrieben, IO.File.Exists(ziel))
-        If Not geschrieben Then Return
+        Assert.True(IO.File.Exists(ziel))
         ' The second Save asks for no name and writes the changed picture to the same file.
         IO.File.Delete(ziel)
         UI.Run(Sub()
