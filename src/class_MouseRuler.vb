@@ -18,7 +18,7 @@ End Class
 ''' CaptureFinished with the start and end points.
 ''' </summary>
 Public Class class_MouseRuler
-    Public Event CaptureFinished As CaptureFishedEventHandler
+    Public Event CaptureFinished As CaptureFinishedEventHandler
     Public Aktiviert As Boolean
     Private WithEvents box As PictureBox
     Private startpunkt As Point

@@ -4,7 +4,7 @@
 ''' the start and end points.
 ''' </summary>
 Public Class class_MouseRulerMark
-    Public Event CaptureFinished As CaptureFishedEventHandlerMark
+    Public Event CaptureFinished As CaptureFinishedEventHandlerMark
     Public Aktiviert As Boolean
     Private WithEvents box As PictureBox
     Private startpunkt As Point

@@ -4,7 +4,7 @@
 ''' CaptureFinished with the start and end points.
 ''' </summary>
 Public Class class_MouseRulerRect
-    Public Event CaptureFinished As CaptureFishedEventHandlerRect
+    Public Event CaptureFinished As CaptureFinishedEventHandlerRect
     Public Aktiviert As Boolean
     Private WithEvents box As PictureBox
     Private startpunkt As Point

@@ -81,7 +81,7 @@ Public Class class_Picture2AscII
                 Dim sLine As String = ""
                 RaiseEvent Busy(yScan, pHeight)
                 For xScan As Integer = 0 To pWidth - 1 Step pixelX
-                    Dim red As Integer = 0
+                    Dim grey As Integer = 0
                     Dim count As Integer = 0
                     For yVal As Integer = 0 To pixelY - 1
                         For xVal As Integer = 0 To pixelX - 1
@@ -92,7 +92,7 @@ Public Class class_Picture2AscII
                                 Dim r As Integer = rgb.R
                                 Dim g As Integer = rgb.G
                                 Dim b As Integer = rgb.B
-                                red += (r + g + b) \ 3
+                                grey += (r + g + b) \ 3
                                 count += 1
                             End If
                         Next xVal
@@ -100,14 +100,14 @@ Public Class class_Picture2AscII
                     ' The inverted mean becomes an index into the 26-character table. 255 \ 26
                     ' + 1 = 10, so the index is (255 - mean) \ 10, in 0..25. A mean of 100
                     ' gives 15 ("s") and black gives "M".
-                    red = CInt((255 - (red \ count)) \ (255 \ ASCIITABLE.Length + 1))
+                    grey = CInt((255 - (grey \ count)) \ (255 \ ASCIITABLE.Length + 1))
 
                     ' Indices up to threshold print as blanks. MaximumThreshHold (25) blanks
                     ' every block.
-                    If red <= threshold Then
-                        red = 0
+                    If grey <= threshold Then
+                        grey = 0
                     End If
-                    sLine &= table(red)
+                    sLine &= table(grey)
                 Next xScan
                 myLines.Add(sLine)
             Next yScan

@@ -6,7 +6,7 @@ Public Class class_core
     Private eventhandler1 As New eventhandler  'Eventhandler für die Sub
     Private undobit As Bitmap
 
-    Public Enum langugage
+    Public Enum language
         english = 0
         german = 1
     End Enum
@@ -520,13 +520,13 @@ Public Class class_core
         Dim deutsch As New class_deutsch
         Dim englisch As New class_englisch
 
-        Public Sub SetLanguage(ByVal sprache As langugage)
+        Public Sub SetLanguage(ByVal sprache As language)
 
-            If sprache = langugage.english Then
+            If sprache = language.english Then
 
                 englisch.SetLanguage()
 
-            ElseIf sprache = langugage.german Then
+            ElseIf sprache = language.german Then
 
                 deutsch.SetLanguage()
 
@@ -1165,7 +1165,7 @@ Public Class class_core
         End Sub
 
         Public Sub deletealllayers()
-            For Replace As Integer = 0 To form_mainform.ebenenanzahl
+            For i As Integer = 0 To form_mainform.ebenenanzahl
                 'immer die erste: die Liste rückt beim Löschen nach
                 layerdelete(0)
             Next

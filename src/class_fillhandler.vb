@@ -32,19 +32,19 @@ Public Class class_fillhandler
                 ' pixel pushed twice before being popped is just painted twice.
                 fillbit.SetPixel(aktuellerpixel.X, aktuellerpixel.Y, FillCol)
                 'überprüfen ob der Punkt nach oben gleche likör hat
-                If UpPixelHaseSameColor(aktuellerpixel.X, aktuellerpixel.Y, StartCol) Then
+                If UpPixelHasSameColor(aktuellerpixel.X, aktuellerpixel.Y, StartCol) Then
                     schlange.Push(New Point(aktuellerpixel.X, aktuellerpixel.Y - 1))
                 End If
                 'überprüfen ob der Punkt nach unten gleche likör hat
-                If DownPixelHaseSameColor(aktuellerpixel.X, aktuellerpixel.Y, StartCol) Then
+                If DownPixelHasSameColor(aktuellerpixel.X, aktuellerpixel.Y, StartCol) Then
                     schlange.Push(New Point(aktuellerpixel.X, aktuellerpixel.Y + 1))
                 End If
                 'überprüfen ob der Punkt rechts gleche likör hat
-                If RightPixelHaseSameColor(aktuellerpixel.X, aktuellerpixel.Y, StartCol) Then
+                If RightPixelHasSameColor(aktuellerpixel.X, aktuellerpixel.Y, StartCol) Then
                     schlange.Push(New Point(aktuellerpixel.X + 1, aktuellerpixel.Y))
                 End If
                 'überprüfen ob der Punkt links gleche likör hat
-                If LeftPixelHaseSameColor(aktuellerpixel.X, aktuellerpixel.Y, StartCol) Then
+                If LeftPixelHasSameColor(aktuellerpixel.X, aktuellerpixel.Y, StartCol) Then
                     schlange.Push(New Point(aktuellerpixel.X - 1, aktuellerpixel.Y))
                 End If
             Loop While schlange.Count > 0
@@ -54,35 +54,35 @@ Public Class class_fillhandler
     End Function
 
     'prüft ob den Punkt mit der definierten Farbe übereinstimmt
-    Public Function UpPixelHaseSameColor(ByVal X As Integer, ByVal Y As Integer, ByVal Col As Color) As Boolean
-        UpPixelHaseSameColor = False
+    Public Function UpPixelHasSameColor(ByVal X As Integer, ByVal Y As Integer, ByVal Col As Color) As Boolean
+        UpPixelHasSameColor = False
         ' The bounds checks in these four functions keep GetPixel inside the bitmap at its edges.
         If Y > 0 Then
-            If fillbit.GetPixel(X, Y - 1) = Col Then UpPixelHaseSameColor = True
+            If fillbit.GetPixel(X, Y - 1) = Col Then UpPixelHasSameColor = True
         End If
     End Function
 
     'prüft ob den Punkt mit der definierten Farbe übereinstimmt
-    Public Function DownPixelHaseSameColor(ByVal X As Integer, ByVal Y As Integer, ByVal Col As Color) As Boolean
-        DownPixelHaseSameColor = False
+    Public Function DownPixelHasSameColor(ByVal X As Integer, ByVal Y As Integer, ByVal Col As Color) As Boolean
+        DownPixelHasSameColor = False
         If Y < fillbit.Height - 1 Then
-            If fillbit.GetPixel(X, Y + 1) = Col Then DownPixelHaseSameColor = True
+            If fillbit.GetPixel(X, Y + 1) = Col Then DownPixelHasSameColor = True
         End If
     End Function
 
     'prüft ob den Punkt mit der definierten Farbe übereinstimmt
-    Public Function RightPixelHaseSameColor(ByVal X As Integer, ByVal Y As Integer, ByVal Col As Color) As Boolean
-        RightPixelHaseSameColor = False
+    Public Function RightPixelHasSameColor(ByVal X As Integer, ByVal Y As Integer, ByVal Col As Color) As Boolean
+        RightPixelHasSameColor = False
         If X < fillbit.Width - 1 Then
-            If fillbit.GetPixel(X + 1, Y) = Col Then RightPixelHaseSameColor = True
+            If fillbit.GetPixel(X + 1, Y) = Col Then RightPixelHasSameColor = True
         End If
     End Function
 
     'prüft ob den Punkt mit der definierten Farbe übereinstimmt
-    Public Function LeftPixelHaseSameColor(ByVal X As Integer, ByVal Y As Integer, ByVal Col As Color) As Boolean
-        LeftPixelHaseSameColor = False
+    Public Function LeftPixelHasSameColor(ByVal X As Integer, ByVal Y As Integer, ByVal Col As Color) As Boolean
+        LeftPixelHasSameColor = False
         If X > 0 Then
-            If fillbit.GetPixel(X - 1, Y) = Col Then LeftPixelHaseSameColor = True
+            If fillbit.GetPixel(X - 1, Y) = Col Then LeftPixelHasSameColor = True
         End If
     End Function
 

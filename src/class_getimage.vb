@@ -6,8 +6,8 @@ Public Class class_getimage
     Dim eventhandler As New class_core.eventhandler
 
     ''' <summary>
-    ''' Picks a loader by the path's ending. The endings are compared case-sensitively, so ".TGA" or
-    ''' ".PSD" goes to Image.FromFile like any other file.
+    ''' Picks a loader by the path's ending. The endings are compared ignoring case, so ".TGA" or
+    ''' ".PSD" goes to its own loader as ".tga" or ".psd" does.
     ''' </summary>
     Public Function GetImage(ByVal path As String) As Bitmap
         ' This 10×10 bitmap is returned when loading fails. Errors go to ShowError and are never
@@ -89,7 +89,7 @@ Public Class class_IconEntpacker
     Private Declare Function SHGetFileInfo Lib "shell32" _
         Alias "SHGetFileInfoA" (ByVal pszPath As String, ByVal _
     dwFileAttributes As Int32, ByRef psfi As SHFILEINFO, ByVal _
-    ByValcbFileInfo As Int32, ByVal uFlags As Int32) As Int32
+    cbFileInfo As Int32, ByVal uFlags As Int32) As Int32
 
     Private Declare Function DestroyIcon Lib "user32" (ByVal hIcon As IntPtr) As Boolean
 

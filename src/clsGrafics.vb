@@ -48,7 +48,7 @@ Public Class clsGrafics
             'Angeben der Breite des Bitmaps um -> (Anzahl Pixel = Bytes)
             'Threadstart: Pointer (Zeiger) wird initialisiert auf die Startposition
             Dim offset As Integer = BitmapData.Stride - b.Width * 3
-            Dim threaddarstellung As IntPtr = BitmapData.Scan0
+            Dim scan0 As IntPtr = BitmapData.Scan0
             Dim pointer As Integer = 0
 
             'For-next für die Höhe (Y) des Bitmaps "pro" Reihe (Breite)
@@ -56,11 +56,11 @@ Public Class clsGrafics
                 'For-next für die Breite (X) des Bitmaps "pro" Punkt
                 For x = 0 To b.Width - 1
                     'Lesen (auslesen) der Werte sogleich mit Zeigererhöhung
-                    r = Marshal.ReadByte(threaddarstellung, pointer + 2)
+                    r = Marshal.ReadByte(scan0, pointer + 2)
                     Histo.HistRed(r) += 1
-                    g = Marshal.ReadByte(threaddarstellung, pointer + 1)
+                    g = Marshal.ReadByte(scan0, pointer + 1)
                     Histo.HistGreen(g) += 1
-                    bl = Marshal.ReadByte(threaddarstellung, pointer)
+                    bl = Marshal.ReadByte(scan0, pointer)
                     Histo.HistBlue(bl) += 1
 
                     ' The weights add up to 256, so the result stays within 0..255. Example:

@@ -5,7 +5,7 @@ Public Class form_gifhandler
     Dim core As New class_core
     Dim selectedframe As Integer = 0
     Dim gifpath As String = ""
-    Dim grafik As New Bitmap(10, 10)
+    Dim gifbild As New Bitmap(10, 10)
     Private fdim As FrameDimension
     Private nAnzBilder As Int32
 
@@ -15,7 +15,7 @@ Public Class form_gifhandler
         Try
             ' The caller's bitmap is kept, not copied, so selecting frames here also changes its
             ' active frame.
-            grafik = gifimage
+            gifbild = gifimage
             gifpath = picpath
         Catch
         End Try
@@ -26,8 +26,8 @@ Public Class form_gifhandler
 
     Private Sub form_gifhandler_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         Try
-            fdim = New FrameDimension(grafik.FrameDimensionsList(0))
-            nAnzBilder = grafik.GetFrameCount(fdim)
+            fdim = New FrameDimension(gifbild.FrameDimensionsList(0))
+            nAnzBilder = gifbild.GetFrameCount(fdim)
 
             For i As Integer = 0 To nAnzBilder - 1
                 framecombo1.Items.Add(Convert.ToString(i + 1))
@@ -51,12 +51,12 @@ Public Class form_gifhandler
 
     Sub FrameUpdate(ByVal frame As Integer)
         selectedframe = frame
-        grafik.SelectActiveFrame(fdim, selectedframe)
-        ' The copy holds only the active frame, so the preview stays fixed when grafik later
+        gifbild.SelectActiveFrame(fdim, selectedframe)
+        ' The copy holds only the active frame, so the preview stays fixed when gifbild later
         ' selects another frame.
-        Dim b As New Bitmap(grafik)
+        Dim b As New Bitmap(gifbild)
         Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(b)
-        g.DrawImage(b, 0, 0, grafik.Width, grafik.Height)
+        g.DrawImage(b, 0, 0, gifbild.Width, gifbild.Height)
         g.Dispose()
         If picbox1.BackgroundImage IsNot Nothing Then picbox1.BackgroundImage.Dispose()
         picbox1.BackgroundImage = b

@@ -29,7 +29,7 @@ Partial Public Class form_helligkeit
                 ' The fourth row is the translation row, so helligkeitswert / 10 is added to red,
                 ' green and blue. The slider runs -10 to 10, giving -1.0 to 1.0. VB's / keeps the
                 ' fraction, so 3 adds 0.3, about 77 of 255 levels.
-                Dim Matrixx As ColorMatrix = New ColorMatrix(New Single()() _
+                Dim farbmatrix As ColorMatrix = New ColorMatrix(New Single()() _
             {New Single() {1, 0, 0, 0, 0}, _
             New Single() {0, 1, 0, 0, 0}, _
             New Single() {0, 0, 1, 0, 0}, _
@@ -39,7 +39,7 @@ Partial Public Class form_helligkeit
                 ' Create an ImageAttributes object and set its color matrix.
                 Dim imgAtt As ImageAttributes = _
                     New ImageAttributes()
-                imgAtt.SetColorMatrix(Matrixx)
+                imgAtt.SetColorMatrix(farbmatrix)
 
                 ' Draw the original image, applying the  
                 ' color matrix.

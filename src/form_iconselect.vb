@@ -3,16 +3,16 @@ Public Class form_iconselect
     Dim icon_large As Bitmap
     Dim icon_path As String
     ''' <summary>
-    ''' 0 selects the small image and 1 the large one. The default of 1 matches the designer, where
-    ''' only the large marker is visible.
+    ''' The size of the image chosen. The default, Large, matches the designer, where only the large
+    ''' marker is visible.
     ''' </summary>
-    Dim icon_set As Integer = 1
+    Dim icon_set As IconSize = IconSize.Large
 
     Private Sub okbut1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles okbut1.Click
 
-        If icon_set = 0 Then
+        If icon_set = IconSize.Small Then
             form_mainform.openimage(icon_small, icon_path, True)
-        ElseIf icon_set = 1 Then
+        ElseIf icon_set = IconSize.Large Then
             form_mainform.openimage(icon_large, icon_path, True)
         End If
         Me.Close()
@@ -32,14 +32,14 @@ Public Class form_iconselect
 
     End Sub
 
-    Private Sub smallbox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smallbut1.Click
-        icon_set = 0
+    Private Sub smallbut1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smallbut1.Click
+        icon_set = IconSize.Small
         markpiclarge1.Visible = False
         markpicsmall1.Visible = True
     End Sub
 
-    Private Sub largebox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles largebut1.Click
-        icon_set = 1
+    Private Sub largebut1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles largebut1.Click
+        icon_set = IconSize.Large
         markpiclarge1.Visible = True
         markpicsmall1.Visible = False
     End Sub

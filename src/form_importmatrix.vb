@@ -20,12 +20,12 @@ Public Class form_importmatrix
         End With
 
 
-        Dim checkzahl4 As Integer = 0
-        Dim fehleraufgetreten As Boolean = False
+        Dim zeichencode As Integer = 0
+        Dim dateivorhanden As Boolean = False
         Dim o As Integer
 
-        fehleraufgetreten = My.Computer.FileSystem.FileExists(pfadtxt1.Text)
-        If fehleraufgetreten = True Then
+        dateivorhanden = My.Computer.FileSystem.FileExists(pfadtxt1.Text)
+        If dateivorhanden = True Then
             Try
                 o = 0
                 Array.Clear(matrixarray, 0, matrixarray.Length)
@@ -33,12 +33,12 @@ Public Class form_importmatrix
                     ' The whole file is read again for every character. A file shorter than 25
                     ' characters throws here and leaves the remaining entries at 0. Characters
                     ' after the 25th are ignored.
-                    checkzahl4 = Convert.ToInt32(My.Computer.FileSystem.ReadAllText(pfadtxt1.Text)(o))
+                    zeichencode = Convert.ToInt32(My.Computer.FileSystem.ReadAllText(pfadtxt1.Text)(o))
                     ' 49 and 48 are the character codes of '1' and '0'. Any other character counts
                     ' as 0.
-                    If checkzahl4 = 49 Then
+                    If zeichencode = 49 Then
                         matrixarray(o) = 1
-                    ElseIf checkzahl4 = 48 Then
+                    ElseIf zeichencode = 48 Then
                         matrixarray(o) = 0
                     Else
                         matrixarray(o) = 0

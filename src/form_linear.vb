@@ -19,7 +19,7 @@ Partial Public Class form_linear
                 If RadioButton1.Checked Then
                     .bildupdate(ModAaform.SkewHorizontal(.bild, winkelvalue.Value, Nothing, Color.Transparent), True)
                 Else
-                    .bildupdate(ModAaform.SkewVerticle(.bild, winkelvalue.Value, Nothing, Color.Transparent), True)
+                    .bildupdate(ModAaform.SkewVertical(.bild, winkelvalue.Value, Nothing, Color.Transparent), True)
                 End If
             End With
 

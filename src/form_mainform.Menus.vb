@@ -312,7 +312,7 @@ Partial Public Class form_mainform
 
         End Try
     End Sub
-    Private Sub UnschärfeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SharpenMoreToolStripMenuItem.Click
+    Private Sub SharpenMoreToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SharpenMoreToolStripMenuItem.Click
         Try
             bildupdate(bild, True)
             effekthandler.Sharpen(bild)
@@ -386,13 +386,13 @@ Partial Public Class form_mainform
 
         End Try
     End Sub
-    Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WavesToolStripMenuItem2.Click
+    Private Sub WavesToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WavesToolStripMenuItem2.Click
         form_waves.Show()
     End Sub
     Private Sub VerzerrenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LinearToolStripMenuItem.Click
         form_linear.Show()
     End Sub
-    Private Sub VerpixelnToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NoiseToolStripMenuItem1.Click
+    Private Sub NoiseToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NoiseToolStripMenuItem1.Click
         form_noise.Show()
     End Sub
     Private Sub TimeMachineToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimeMachineToolStripMenuItem.Click
@@ -439,7 +439,7 @@ Partial Public Class form_mainform
     End Sub
 
     '***************** EDGE DETECTION
-    Private Sub HorizontalToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EdgeQuickToolStripMenuItem.Click
+    Private Sub EdgeQuickToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EdgeQuickToolStripMenuItem.Click
         Try
             bildupdate(bild, True)
             AACustomFilters.BitmapFilter.EdgeDetectQuick(bild)
@@ -447,7 +447,7 @@ Partial Public Class form_mainform
         Catch
         End Try
     End Sub
-    Private Sub VerticalToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EdgeCustomToolStripMenuItem.Click
+    Private Sub EdgeCustomToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EdgeCustomToolStripMenuItem.Click
         bildupdate(bild, True)
         form_edgedetect.Show()
     End Sub
@@ -457,7 +457,7 @@ Partial Public Class form_mainform
     Private Sub ColorMatrixToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ColorMatrixToolStripMenuItem.Click
         form_colormatrix.Show()
     End Sub
-    Private Sub ImportierenToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportEffectToolStripMenuItem1.Click
+    Private Sub ImportEffectToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportEffectToolStripMenuItem1.Click
         form_importmatrix.Show()
     End Sub
     Private Sub HelligkeitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BrightnessToolStripMenuItem.Click
@@ -469,10 +469,10 @@ Partial Public Class form_mainform
     Private Sub HSLFilterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HSLFilterToolStripMenuItem.Click
         form_hslfilter.Show()
     End Sub
-    Private Sub FarbtonToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ColorBalanceToolStripMenuItem.Click
+    Private Sub ColorBalanceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ColorBalanceToolStripMenuItem.Click
         form_colorbalance.Show()
     End Sub
-    Private Sub ToolStripMenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles turn90.Click
+    Private Sub turn90_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles turn90.Click
         'Bild drehen: 90°
         Try
             bildupdate(bild, True)
@@ -484,7 +484,7 @@ Partial Public Class form_mainform
 
         End Try
     End Sub
-    Private Sub ToolStripMenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles turn180.Click
+    Private Sub turn180_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles turn180.Click
         Try
             bildupdate(bild, True)
             bild.RotateFlip(RotateFlipType.Rotate180FlipNone)
@@ -493,7 +493,7 @@ Partial Public Class form_mainform
 
         End Try
     End Sub
-    Private Sub ToolStripMenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles turn270.Click
+    Private Sub turn270_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles turn270.Click
         Try
             bildupdate(bild, True)
             bild.RotateFlip(RotateFlipType.Rotate270FlipNone)
@@ -542,9 +542,9 @@ Partial Public Class form_mainform
     Private Sub EnglishToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnglishToolStripMenuItem.Click
         ' The setting is written before SetLanguage runs, so the choice is kept even if switching
         ' the texts throws. A value of 0 means English and 1 means German.
-        My.Settings.language = 0
+        My.Settings.language = class_core.language.english
         Try
-            languagehandler.SetLanguage(class_core.langugage.english)
+            languagehandler.SetLanguage(class_core.language.english)
         Catch
 
         End Try
@@ -552,9 +552,9 @@ Partial Public Class form_mainform
         Refresh()
     End Sub
     Private Sub DeutschToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeutschToolStripMenuItem.Click
-        My.Settings.language = 1
+        My.Settings.language = class_core.language.german
         Try
-            languagehandler.SetLanguage(class_core.langugage.german)
+            languagehandler.SetLanguage(class_core.language.german)
         Catch
 
         End Try

@@ -33,7 +33,7 @@ Partial Public Class form_mainform
     Public bildsize As Size
     Public dateipfad As String
     ''' <summary>
-    ''' Boolean fields start as False, so the form begins with bildoeffen False until it is set.
+    ''' Boolean fields start as False, so the form begins with bildoffen False until it is set.
     ''' </summary>
     Public bildoffen As Boolean
     Public icon1 As Icon

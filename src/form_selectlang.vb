@@ -7,9 +7,9 @@ Public Class form_selectlang
         ' dialog open.
         If ComboBox1.Text = "Deutsch" Or ComboBox1.Text = "English" Then
             If ComboBox1.Text = "English" Then
-                sprachhandler.SetLanguage(class_core.langugage.english)
+                sprachhandler.SetLanguage(class_core.language.english)
             ElseIf ComboBox1.Text = "Deutsch" Then
-                sprachhandler.SetLanguage(class_core.langugage.german)
+                sprachhandler.SetLanguage(class_core.language.german)
             End If
             Me.Close()
         Else

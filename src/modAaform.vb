@@ -592,7 +592,7 @@ Module ModAaform
         Return CreateTransform(SrcPic, xCorner, yCorner, CallBackFunc, BgColor)
     End Function
     '
-    Public Function SkewVerticle(ByRef SrcPic As Bitmap, ByRef Angle As Double, _
+    Public Function SkewVertical(ByRef SrcPic As Bitmap, ByRef Angle As Double, _
         ByVal CallBackFunc As CallBack, ByRef BgColor As Color) As Bitmap
         ' Shifts the left edge down by Tan(Angle) * Width while the right stays put. A 100 by 50
         ' image at 45 degrees becomes about 150 high.

@@ -78,19 +78,19 @@ Public Class usc_histogram
 
 #Region "Private"
 
-    Private Sub frmShowHist_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub usc_histogram_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         hc.LowValue = 0
         hc.HighValue = 255
     End Sub
 
-    Private Sub frmShowHist_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
+    Private Sub usc_histogram_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left And histedit Then
             m_StartPoint = e.Location
             StartHC = hc
         End If
     End Sub
 
-    Private Sub frmShowHist_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
+    Private Sub usc_histogram_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left And histedit Then
             Try
                 Dim bildbreit As Single, dif As Integer
@@ -125,9 +125,9 @@ Public Class usc_histogram
         End If
     End Sub
 
-    Private Sub frmShowHist_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseUp
+    Private Sub usc_histogram_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseUp
         ' Takes in the release position before the correction is run on the image.
-        frmShowHist_MouseMove(sender, e)
+        usc_histogram_MouseMove(sender, e)
         ' Only the left button while editing, once a histogram is shown. The image is first set
         ' back to the backup, so a second drag does not add to the first.
         If e.Button = Windows.Forms.MouseButtons.Left And histedit And aktualisieren Then
@@ -139,7 +139,7 @@ Public Class usc_histogram
         End If
     End Sub
 
-    Private Sub frmShowHist_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
+    Private Sub usc_histogram_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         If aktualisieren Then
 
             Dim bildbreit As Single
@@ -152,7 +152,7 @@ Public Class usc_histogram
                 Dim bluepen As New Pen(cBlue, bildbreit + 0.99F)
                 Dim greypen As New Pen(cGrey, bildbreit + 0.99F)
                 ' A width of 0 draws one pixel wide whatever the scale.
-                Dim blackxorpen As New Pen(Color.Black, 0)
+                Dim blackpen As New Pen(Color.Black, 0)
 
                 ' Curve of the correction: flat up to the low value, rising up to the high value,
                 ' flat after it.
@@ -166,7 +166,7 @@ Public Class usc_histogram
                 ZeichenFlaeche.TranslateTransform(0, Me.ClientRectangle.Height)
                 ZeichenFlaeche.ScaleTransform(bildbreit, CType(Me.ClientRectangle.Height / (h.maxValue + 1), Single))
 
-                ZeichenFlaeche.DrawLines(blackxorpen, l)
+                ZeichenFlaeche.DrawLines(blackpen, l)
 
                 For i As Integer = 0 To 255
                     If redakt = True Then ZeichenFlaeche.DrawLine(redpen, i, 0, i, -h.HistRed(i))
@@ -178,7 +178,7 @@ Public Class usc_histogram
                 greenpen.Dispose()
                 bluepen.Dispose()
                 greypen.Dispose()
-                blackxorpen.Dispose()
+                blackpen.Dispose()
             Catch ex As Exception
             End Try
         End If
@@ -187,7 +187,7 @@ Public Class usc_histogram
     ''' <summary>
     ''' The drawing scale depends on the client size.
     ''' </summary>
-    Private Sub frmShowHist_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub usc_histogram_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Me.Invalidate()
     End Sub
 

@@ -54,11 +54,11 @@ Public Class usc_picpanel1
         y_gr.Dispose()
     End Sub
     
-    Private Sub UserControl1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub usc_picpanel1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         redraw()
     End Sub
 
-    Private Sub UserControl1_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
+    Private Sub usc_picpanel1_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         redraw()
     End Sub
 End Class
