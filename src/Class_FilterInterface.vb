@@ -122,8 +122,7 @@ Public Structure HslColor
     ''' Bytes are scaled to 0..1. Pure red gives H 0, S 1, L 0.5.
     ''' </summary>
     Public Overloads Shared Function FromRgb(ByVal C As Color) As HslColor
-        Dim result As HslColor = HslColor.FromRgb(C.R / 255.0, C.G / 255.0, C.B / 255.0)
-        Return result
+        Return HslColor.FromRgb(C.R / 255.0, C.G / 255.0, C.B / 255.0)
     End Function
 
     ''' <summary>
@@ -221,8 +220,7 @@ Public Structure HslColor
     End Function
 
     Public Overloads Shared Function ToRgb(ByVal C As HslColor) As Color
-        Dim result As Color = HslColor.ToRgb(C.H, C.S, C.L)
-        Return result
+        Return HslColor.ToRgb(C.H, C.S, C.L)
     End Function
 
 End Structure

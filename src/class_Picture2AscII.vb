@@ -100,7 +100,7 @@ Public Class class_Picture2AscII
                     ' The inverted mean becomes an index into the 26-character table. 255 \ 26
                     ' + 1 = 10, so the index is (255 - mean) \ 10, in 0..25. A mean of 100
                     ' gives 15 ("s") and black gives "M".
-                    grey = CInt((255 - (grey \ count)) \ (255 \ ASCIITABLE.Length + 1))
+                    grey = (255 - (grey \ count)) \ (255 \ ASCIITABLE.Length + 1)
 
                     ' Indices up to threshold print as blanks. MaximumThreshHold (25) blanks
                     ' every block.
@@ -164,8 +164,7 @@ Public Class class_Picture2AscII
                 End If
 
                 ''In Preview umrechnen
-                Dim preview As New Bitmap(myPicture, maxWidth, maxHeight)
-                Return preview
+                Return New Bitmap(myPicture, maxWidth, maxHeight)
             End If
         End Get
 

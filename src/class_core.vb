@@ -1097,15 +1097,12 @@ Public Class class_core
         End Class
         Public Sub SetDrawCursor(ByVal CursorBitmap As Bitmap)
             Try
-                With CursorBitmap
-                    If Not (CursorBitmap Is Nothing) Then
-                        Dim GetIcon As New GetIcon(CursorBitmap)
-                        Dim myIIcon As Icon = GetIcon.NewIcon
-                        If myIIcon IsNot Nothing Then
-                            form_mainform.bildanzeige.Cursor = New Cursor(CursorBitmap.GetHicon())
-                        End If
+                If Not (CursorBitmap Is Nothing) Then
+                    Dim cursoricon As Icon = New GetIcon(CursorBitmap).NewIcon
+                    If cursoricon IsNot Nothing Then
+                        form_mainform.bildanzeige.Cursor = New Cursor(CursorBitmap.GetHicon())
                     End If
-                End With
+                End If
             Catch
                 form_mainform.bildanzeige.Cursor = Cursors.Arrow
             End Try

@@ -27,13 +27,12 @@ Public Class class_getimage
                 eventhandler.ShowError("Could not open File!", ex)
             End Try
         ElseIf path.ToLower.EndsWith(".exe") = True Or path.ToLower.EndsWith(".dll") = True Or path.ToLower.EndsWith(".ocx") = True Then
-            Dim tempico As New class_IconEntpacker
+            Dim entpacker As New class_IconEntpacker
 
-            tempico = New class_IconEntpacker
             Try
                 ' Program files and libraries give their shell icon, not pixel content, always at
                 ' the large size.
-                Using ico As Icon = tempico.Extract(path, IconSize.Large)
+                Using ico As Icon = entpacker.Extract(path, IconSize.Large)
                     bit = ico.ToBitmap
                 End Using
             Catch ex As Exception

@@ -5,8 +5,6 @@ Imports System.Net
 
 Public Class class_webpic
     Public Shared Function WebPic(ByVal ImageURL As String) As System.Drawing.Bitmap
-        Dim IsValid As Boolean
-
         'Clean provided URL
         Dim strURL As String = Trim(ImageURL)
         If Not strURL.ToLower().StartsWith("http://") AndAlso Not strURL.ToLower().StartsWith("https://") Then strURL = "http://" & strURL
@@ -17,9 +15,7 @@ Public Class class_webpic
         Dim objStream As New MemoryStream(objWC.DownloadData(strURL))
 
         'Read stream into a bitmap object
-        Dim objBmp As Bitmap = Bitmap.FromStream(objStream)
-        IsValid = True
-        Return CType(objBmp, Bitmap)
+        Return Bitmap.FromStream(objStream)
 
     End Function
 End Class

@@ -4,8 +4,6 @@ Public Class class_xmlreader
     Public Function ReadXML(ByVal pfad As String) As Bitmap
 
         Dim Bytearray As String
-
-        Dim tempbit As Bitmap
         Dim xmlre As New XmlTextReader(pfad)
         ' DTD and external references are not resolved.
         xmlre.XmlResolver = Nothing
@@ -19,8 +17,7 @@ Public Class class_xmlreader
         End Try
         Dim data() As Byte = Convert.FromBase64String(Bytearray)
         Dim stream As New IO.MemoryStream(data)
-        tempbit = New Bitmap(stream)
 
-        Return tempbit
+        Return New Bitmap(stream)
     End Function
 End Class

@@ -16,9 +16,7 @@ Public Class class_xmlwriter
         zwischenbit.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
         zwischenbit.Dispose()
 
-        Dim bytes() As Byte
-        bytes = ms.ToArray()
-        Bytearray = Convert.ToBase64String(bytes)
+        Bytearray = Convert.ToBase64String(ms.ToArray())
 
         Dim bytes2 As String = ""
 

@@ -31,9 +31,7 @@ Public Class clsGrafics
         Histo.maxValue = 0
         Dim x, y As Integer
         Dim r, g, bl, Grey As Byte
-        Dim Daten As Bitmap
         Try
-            Daten = b
 
             'Angeben des zu sperrenden Bereichs
             Dim zuSperrenderBereich As New Rectangle(0, 0, b.Width, b.Height)
@@ -42,7 +40,7 @@ Public Class clsGrafics
             'Hier wird der Bereich gesperrt, ausgelesen und in die Bitmap-Data geschrieben,
             'sie gibt die Sperrung des Bitmaps an und das Format ist wichtig,
             'da wir hier das 8Bit Lockbits benutzen können
-            Dim BitmapData As BitmapData = Daten.LockBits(zuSperrenderBereich, _
+            Dim BitmapData As BitmapData = b.LockBits(zuSperrenderBereich, _
                 ImageLockMode.ReadOnly, PixelFormat.Format24bppRgb)
 
             'Angeben der Breite des Bitmaps um -> (Anzahl Pixel = Bytes)

@@ -19,7 +19,7 @@ Public Class form_edgedetect
     ''' Difference and Homogenity use only threshold, and the rest use neither.
     ''' </summary>
     Private Sub ComboBox1_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedValueChanged
-        If CheckIfAllComboItemIsSelected() = False Then
+        If CheckIfComboItemIsSelected() = False Then
             numbar1.Enabled = False
             numbar2.Enabled = False
             Exit Sub
@@ -49,41 +49,37 @@ Public Class form_edgedetect
     End Sub
 
     Private Sub applybut1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles applybut1.Click
-        Dim form_caller As form_mainform
         ' Uses the main form's default instance, so the filter acts on the picture the user sees.
-        form_caller = form_mainform
-
-        If CheckIfAllComboItemIsSelected() = False Then
+        If CheckIfComboItemIsSelected() = False Then
             eventhandler.ShowError("Please select a valid edge detection type!")
             Exit Sub
         Else
             If ComboBox1.SelectedItem = ComboBox1.Items(0) Then
                 ' Any return value is discarded, so only changes made to bild itself reach
                 ' bildupdate below.
-                AACustomFilters.BitmapFilter.EdgeDetectQuick(form_caller.bild)
+                AACustomFilters.BitmapFilter.EdgeDetectQuick(form_mainform.bild)
             ElseIf ComboBox1.SelectedItem = ComboBox1.Items(1) Then
-                AACustomFilters.BitmapFilter.EdgeDetectConvolution(form_caller.bild, numbar1.Value, numbar2.Value)
+                AACustomFilters.BitmapFilter.EdgeDetectConvolution(form_mainform.bild, numbar1.Value, numbar2.Value)
             ElseIf ComboBox1.SelectedItem = ComboBox1.Items(2) Then
-                AACustomFilters.BitmapFilter.EdgeDetectDifference(form_caller.bild, numbar2.Value)
+                AACustomFilters.BitmapFilter.EdgeDetectDifference(form_mainform.bild, numbar2.Value)
             ElseIf ComboBox1.SelectedItem = ComboBox1.Items(3) Then
-                AACustomFilters.BitmapFilter.EdgeDetectHomogenity(form_caller.bild, numbar2.Value)
+                AACustomFilters.BitmapFilter.EdgeDetectHomogenity(form_mainform.bild, numbar2.Value)
             ElseIf ComboBox1.SelectedItem = ComboBox1.Items(4) Then
-                AACustomFilters.BitmapFilter.EdgeDetectVertical(form_caller.bild)
+                AACustomFilters.BitmapFilter.EdgeDetectVertical(form_mainform.bild)
             ElseIf ComboBox1.SelectedItem = ComboBox1.Items(5) Then
-                AACustomFilters.BitmapFilter.EdgeDetectHorizontal(form_caller.bild)
+                AACustomFilters.BitmapFilter.EdgeDetectHorizontal(form_mainform.bild)
             End If
         End If
-        form_caller.bildupdate(form_caller.bild, True)
+        form_mainform.bildupdate(form_mainform.bild, True)
 
         core.AddLog("Effect: Edge Detect")
-        form_caller = Nothing
     End Sub
 
     ''' <summary>
     ''' False while no list item is selected, as with the initial "(none selected)" text or typed
     ''' text.
     ''' </summary>
-    Function CheckIfAllComboItemIsSelected() As Boolean
+    Function CheckIfComboItemIsSelected() As Boolean
         If Not ComboBox1.SelectedItem = ComboBox1.Items(0) And Not ComboBox1.SelectedItem = ComboBox1.Items(1) And Not ComboBox1.SelectedItem = ComboBox1.Items(2) And Not ComboBox1.SelectedItem = ComboBox1.Items(3) And Not ComboBox1.SelectedItem = ComboBox1.Items(4) And Not ComboBox1.SelectedItem = ComboBox1.Items(5) Then
             Return False
         Else

@@ -659,7 +659,7 @@ Partial Public Class form_mainform
                         ' Text is always black, placed with its top-left corner at the click
                         ' point. txteinf is cleared at once, so one click inserts the text one
                         ' time only.
-                        grafik.DrawString(txt, txtfont, Brushes.Black, CType(e.X, Single), CType(e.Y, Single))
+                        grafik.DrawString(txt, txtfont, Brushes.Black, e.X, e.Y)
                         txteinf = False
                     ElseIf brightenakt Or darkenakt Then
                         If brightenakt Then

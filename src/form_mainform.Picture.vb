@@ -18,8 +18,7 @@ Partial Public Class form_mainform
                 ' shown at the default location.
                 objectcontrol.Visible = False
                 bildanzeige.Controls.Add(objectcontrol) 'Umrandung zu PictureBox hinzufügen
-                Dim balken As New System.Drawing.Point(posx, posy) ' Localtion festlegen von Balken
-                objectcontrol.Location = balken 'Balken Location setzen
+                objectcontrol.Location = New System.Drawing.Point(posx, posy) 'Balken Location setzen
                 objectcontrol.Visible = True
                 objectcontrol.Focus()
             Catch
@@ -268,14 +267,13 @@ Partial Public Class form_mainform
         If (speicherpfad = "" And bildoffen = True) Then
             e.Cancel = True
             Dim bildspeichern As form_speichern
-            Dim bildspeichern1 As form_speichern
             Try
                 If (dateipfad <> "") Then
                     bildspeichern = New form_speichern(My.Computer.FileSystem.GetFileInfo(dateipfad).Name.Replace("Name: ", ""), bild)
                     bildspeichern.Show()
                 Else
-                    bildspeichern1 = New form_speichern("Picture1", bild)
-                    bildspeichern1.Show()
+                    bildspeichern = New form_speichern("Picture1", bild)
+                    bildspeichern.Show()
                 End If
 
             Catch
@@ -402,7 +400,7 @@ Partial Public Class form_mainform
                 psd_image.Load(Dateipfad1)
                 ' FromHbitmap creates a GDI+ bitmap from the GDI handle returned by the PSD
                 ' decoder.
-                image1 = System.Drawing.Bitmap.FromHbitmap((psd_image.GetHBitmap()))
+                image1 = System.Drawing.Bitmap.FromHbitmap(psd_image.GetHBitmap())
             Catch ex As Exception
                 eventhandler.ShowError("Could not open File!", ex)
             End Try
@@ -473,14 +471,12 @@ Partial Public Class form_mainform
     End Sub
 
     Private Sub ÖffnenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ÖffnenToolStripMenuItem.Click
-        Dim dnpfaderg As DialogResult
         With bildoeffnen1
-            dnpfaderg = bildoeffnen1.ShowDialog
-            If dnpfaderg = DialogResult.OK And bildoeffnen1.FileName <> "" Then
+            If .ShowDialog() = DialogResult.OK And .FileName <> "" Then
                 Try
                     ' dateipfad is set before the image opens, so later close and save code sees
                     ' the new path.
-                    dateipfad = bildoeffnen1.FileName
+                    dateipfad = .FileName
                     openimage(dateipfad, True)
                 Catch
 
@@ -495,8 +491,7 @@ Partial Public Class form_mainform
     End Sub
 
     Private Sub AusWebsiteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AusWebsiteToolStripMenuItem.Click
-        Dim url As String = ""
-        url = InputBox("Please insert the URL of the Picture.", "Import Image from Website...", "http://")
+        Dim url As String = InputBox("Please insert the URL of the Picture.", "Import Image from Website...", "http://")
         Try
             openimage(class_webpic.WebPic(url), url, False)
         Catch ex As Exception

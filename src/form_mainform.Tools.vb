@@ -95,16 +95,15 @@ Partial Public Class form_mainform
                     ' the pixel being read. The RGB text goes above it at cursor height.
                     Dim quadrat As New Rectangle(e.X + 20, e.Y + 20, 24, 24)
                     Dim quadrat2 As New RectangleF(e.X + 20, e.Y + 20, 24, 24)
-                    Dim f As Font = Me.Font
 
                     ' e.X and e.Y are used directly as image pixel coordinates. Outside the image
                     ' GetPixel throws, and the empty Catch skips the overlay.
                     mauscolor = bild.GetPixel(e.X, e.Y)
-                    ro = Convert.ToInt32(mauscolor.R)
-                    gr = Convert.ToInt32(mauscolor.G)
-                    bl = Convert.ToInt32(mauscolor.B)
+                    ro = mauscolor.R
+                    gr = mauscolor.G
+                    bl = mauscolor.B
                     Dim g As System.Drawing.Graphics = bildanzeige.CreateGraphics()
-                    g.DrawString("RGB: " & ro & ", " & gr & ", " & bl, f, Brushes.White, e.X + 20, e.Y)
+                    g.DrawString("RGB: " & ro & ", " & gr & ", " & bl, Me.Font, Brushes.White, e.X + 20, e.Y)
 
                     Dim stift As New Pen(mauscolor), pinsel As New SolidBrush(mauscolor)
                     g.DrawRectangle(stift, quadrat)

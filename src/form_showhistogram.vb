@@ -7,8 +7,8 @@ Public Class form_showhistogram
     ''' dragged.
     ''' </summary>
     Private Sub frmShowHist_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        hc.LowValue = CByte(0)
-        hc.HighValue = CByte(255)
+        hc.LowValue = 0
+        hc.HighValue = 255
     End Sub
     Private h As Histogram
     Private hc As HistCorr
@@ -18,10 +18,10 @@ Public Class form_showhistogram
     ''' Alpha 90 makes the four channel bars partly transparent, so overlapping channels stay
     ''' visible through each other.
     ''' </summary>
-    Private cRed As System.Drawing.Color = System.Drawing.Color.FromArgb(CType(CType(90, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-    Private cGreen As System.Drawing.Color = System.Drawing.Color.FromArgb(CType(CType(90, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(0, Byte), Integer))
-    Private cBlue As System.Drawing.Color = System.Drawing.Color.FromArgb(CType(CType(90, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer))
-    Private cGrey As System.Drawing.Color = System.Drawing.Color.FromArgb(CType(CType(90, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+    Private cRed As System.Drawing.Color = System.Drawing.Color.FromArgb(90, 255, 0, 0)
+    Private cGreen As System.Drawing.Color = System.Drawing.Color.FromArgb(90, 0, 255, 0)
+    Private cBlue As System.Drawing.Color = System.Drawing.Color.FromArgb(90, 0, 0, 255)
+    Private cGrey As System.Drawing.Color = System.Drawing.Color.FromArgb(90, 255, 255, 255)
 
     Private m_StartPoint As Point
     Private m_EndPoint As Point
@@ -129,9 +129,9 @@ Public Class form_showhistogram
         Dim pen As New Pen(System.Drawing.Color.Black, 0)
         Dim p1 As New PointF(0, 0)
         ' Line from (low, 0) to (high, max) over the histogram shows the chosen levels.
-        Dim p2 As New PointF(CSng(hc.LowValue), 0)
-        Dim p3 As New PointF(CSng(hc.HighValue), CSng(-h.maxValue))
-        Dim p4 As New PointF(255, CSng(-h.maxValue))
+        Dim p2 As New PointF(hc.LowValue, 0)
+        Dim p3 As New PointF(hc.HighValue, -h.maxValue)
+        Dim p4 As New PointF(255, -h.maxValue)
 
         Dim points() As PointF = New PointF() {p1, p2, p3, p4}
 

@@ -26,33 +26,31 @@ Public Class form_speichern
 
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        With form_mainform
-            ' If the dialog is cancelled nothing is written and both forms stay open.
-            bildspeichern1.FileName = "Picture1"
-            If bildspeichern1.ShowDialog() <> DialogResult.OK Then Exit Sub
-            If bildspeichern1.FileName <> "" Then
-                ' The format follows the extension, in upper or lower case.
-                If bildspeichern1.FileName.ToLower.EndsWith(".bmp") Then
-                    vorschaubit.Save(bildspeichern1.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
-                ElseIf bildspeichern1.FileName.ToLower.EndsWith(".jpg") Or bildspeichern1.FileName.ToLower.EndsWith(".jpeg") Then
-                    vorschaubit.Save(bildspeichern1.FileName, System.Drawing.Imaging.ImageFormat.Jpeg)
-                ElseIf bildspeichern1.FileName.ToLower.EndsWith(".png") Then
-                    vorschaubit.Save(bildspeichern1.FileName, System.Drawing.Imaging.ImageFormat.Png)
-                ElseIf bildspeichern1.FileName.ToLower.EndsWith(".gif") Then
-                    vorschaubit.Save(bildspeichern1.FileName, System.Drawing.Imaging.ImageFormat.Gif)
-                ElseIf bildspeichern1.FileName.ToLower.EndsWith(".emf") Then
-                    vorschaubit.Save(bildspeichern1.FileName, System.Drawing.Imaging.ImageFormat.Emf)
-                ElseIf bildspeichern1.FileName.ToLower.EndsWith(".wmf") Then
-                    vorschaubit.Save(bildspeichern1.FileName, System.Drawing.Imaging.ImageFormat.Wmf)
-                ElseIf bildspeichern1.FileName.ToLower.EndsWith(".tif") Or bildspeichern1.FileName.ToLower.EndsWith(".tiff") Then
-                    vorschaubit.Save(bildspeichern1.FileName, System.Drawing.Imaging.ImageFormat.Tiff)
-                ElseIf bildspeichern1.FileName.ToLower.EndsWith(".exif") Then
-                    vorschaubit.Save(bildspeichern1.FileName, System.Drawing.Imaging.ImageFormat.Exif)
-                ElseIf bildspeichern1.FileName.ToLower.EndsWith(".ico") Then
-                    vorschaubit.Save(bildspeichern1.FileName, System.Drawing.Imaging.ImageFormat.Icon)
-                End If
+        ' If the dialog is cancelled nothing is written and both forms stay open.
+        bildspeichern1.FileName = "Picture1"
+        If bildspeichern1.ShowDialog() <> DialogResult.OK Then Exit Sub
+        If bildspeichern1.FileName <> "" Then
+            ' The format follows the extension, in upper or lower case.
+            If bildspeichern1.FileName.ToLower.EndsWith(".bmp") Then
+                vorschaubit.Save(bildspeichern1.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
+            ElseIf bildspeichern1.FileName.ToLower.EndsWith(".jpg") Or bildspeichern1.FileName.ToLower.EndsWith(".jpeg") Then
+                vorschaubit.Save(bildspeichern1.FileName, System.Drawing.Imaging.ImageFormat.Jpeg)
+            ElseIf bildspeichern1.FileName.ToLower.EndsWith(".png") Then
+                vorschaubit.Save(bildspeichern1.FileName, System.Drawing.Imaging.ImageFormat.Png)
+            ElseIf bildspeichern1.FileName.ToLower.EndsWith(".gif") Then
+                vorschaubit.Save(bildspeichern1.FileName, System.Drawing.Imaging.ImageFormat.Gif)
+            ElseIf bildspeichern1.FileName.ToLower.EndsWith(".emf") Then
+                vorschaubit.Save(bildspeichern1.FileName, System.Drawing.Imaging.ImageFormat.Emf)
+            ElseIf bildspeichern1.FileName.ToLower.EndsWith(".wmf") Then
+                vorschaubit.Save(bildspeichern1.FileName, System.Drawing.Imaging.ImageFormat.Wmf)
+            ElseIf bildspeichern1.FileName.ToLower.EndsWith(".tif") Or bildspeichern1.FileName.ToLower.EndsWith(".tiff") Then
+                vorschaubit.Save(bildspeichern1.FileName, System.Drawing.Imaging.ImageFormat.Tiff)
+            ElseIf bildspeichern1.FileName.ToLower.EndsWith(".exif") Then
+                vorschaubit.Save(bildspeichern1.FileName, System.Drawing.Imaging.ImageFormat.Exif)
+            ElseIf bildspeichern1.FileName.ToLower.EndsWith(".ico") Then
+                vorschaubit.Save(bildspeichern1.FileName, System.Drawing.Imaging.ImageFormat.Icon)
             End If
-        End With
+        End If
         ' Yes and No both end by closing this dialog and then the main form.
         Me.Close()
         form_mainform.Close()
