@@ -6,17 +6,9 @@ Public Class form_colormatrix
     Private Sub restorebut1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles restorebut1.Click
         Call core.RestorePicture()
     End Sub
-    Private Sub form_colormatrix_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Try
-            ' Apply takes the copy again from the picture shown then, so its size always fits;
-            ' a clone that fails there is reported through ShowError.
-            bitclone = form_mainform.bild.Clone
-        Catch
-        End Try
-    End Sub
-
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Try
+            ' The copy is taken from the picture shown now, so its size always fits.
             bitclone = form_mainform.bild.Clone
             bitclonegrafik = Graphics.FromImage(bitclone)
             ' Rows are red, green, blue, alpha and a constant term; the designer's ones on the
